@@ -1,0 +1,114 @@
+Public Class Dialog3
+
+    Private Sub Dialog16_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            code1.Text = ""
+            code2.Text = ""
+            code3.Text = ""
+            code4.Text = ""
+            code5.Text = ""
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub activatebttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles activatebttn.Click
+        Try
+            If WebBrowser1.DocumentText.Contains(code1.Text) = True AndAlso WebBrowser1.DocumentText.Contains(code2.Text) = True AndAlso WebBrowser1.DocumentText.Contains(code3.Text) = True AndAlso WebBrowser1.DocumentText.Contains(code4.Text) = True AndAlso WebBrowser1.DocumentText.Contains(code5.Text) = True Then
+                MessageBox.Show("Product Successfully Activated." _
+                                & vbNewLine _
+                                & "Please keep a copy of this product key for future reference", "Activation Successful", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                activatebttn.Enabled = False
+                My.Settings.activate = True
+                My.Settings.Save()
+            Else
+                MessageBox.Show("Invalid Product Key.", "Invalid Product Key", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub cancelbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancelbttn.Click
+        Try
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Me.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub getkeybttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles getkeybttn.Click
+        Try
+            MessageBox.Show("Activation Instructions:" _
+                            & vbNewLine _
+                            & vbNewLine _
+                            & "1) After buying the product key, click on ' Return to SydaVan ' button, if you are not automatically redirected to ' Product Activation Key ' webpage." _
+                            & vbNewLine _
+                            & vbNewLine _
+                            & "2) After navigating to the ' Product Activation Key' webpage, do as instructed to activate the product.", "Product Activation Instructions", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Form2.Show()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Try
+            If code1.Text = "" AndAlso code2.Text = "" AndAlso code3.Text = "" AndAlso code4.Text = "" AndAlso code5.Text = "" Then
+                activatebttn.Enabled = False
+            Else
+                If My.Settings.activate = True Then
+                    activatebttn.Enabled = False
+                Else
+                    activatebttn.Enabled = True
+                End If
+            End If
+        Catch ex As Exception
+            Timer1.Enabled = False
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Application.Exit()
+        End Try
+    End Sub
+
+    Private Sub code1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles code1.LostFocus
+        Try
+            code1.Text = code1.Text.ToUpper
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub code2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles code2.LostFocus
+        Try
+            code2.Text = code2.Text.ToUpper
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub code3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles code3.LostFocus
+        Try
+            code3.Text = code3.Text.ToUpper
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub code4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles code4.LostFocus
+        Try
+            code4.Text = code4.Text.ToUpper
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub code5_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles code5.LostFocus
+        Try
+            code5.Text = code5.Text.ToUpper
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+End Class
