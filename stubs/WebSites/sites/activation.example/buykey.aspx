@@ -1,0 +1,1 @@
+<html><body>Buy a SydaVan Contacts product key.</body></html>

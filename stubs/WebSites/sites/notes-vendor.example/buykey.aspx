@@ -1,0 +1,1 @@
+<html><body>Buy a Lanrora QuickNotes product key.</body></html>

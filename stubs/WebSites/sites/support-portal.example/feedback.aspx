@@ -1,0 +1,1 @@
+<html><body>Send us your feedback.</body></html>

@@ -1,0 +1,1 @@
+<html><body>SydaVan Contacts: contacts in groups.</body></html>

@@ -1,0 +1,1 @@
+<html><body>Lanrora QuickNotes: a tabbed note editor.</body></html>
