@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Form1
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1324,4 +1340,97 @@ Partial Class Form1
         Me.PerformLayout()
 
     End Sub
+#Region " Windows Form Designer generated code "
+
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents filemenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents newfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents openfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents savefile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents autosave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPrintPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents exitapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents editmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents undos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents redos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cuts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents copys As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pastes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents selects As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents formatmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtfont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txthighlight As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents insertmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents insertimg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents removeall As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents clears As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents clearclip As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents highlighter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents highlightcolor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtparagraph As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents findmenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rtfctxmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents txtfind As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents findreplace As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents findfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cuts2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents copys2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pastes2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents clears2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents selects2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents txtfont2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtparagraph2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tabcontrolctxmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents renametab As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents removetab As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents closetab As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtfind2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents findreplace2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents richtextbox2 As RichTextBoxPrintCtrl.RichTextBoxPrintCtrl.RichTextBoxPrintCtrl
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents notifyctxmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents showapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents hideapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents read As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents newpass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents loadback As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents backdata As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents clearbackup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents showtop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents restoredef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents aboutapp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents exitapp2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents FontDialog2 As System.Windows.Forms.FontDialog
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
+#End Region
 End Class

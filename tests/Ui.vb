@@ -1,0 +1,95 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the programs' windows from a test: while an action runs, a timer waits for each expected
+''' window in turn (its type name or its title) and answers it. A message box that was not expected
+''' is closed and fails the test instead of blocking it.
+''' </summary>
+Public Module Ui
+
+    Public Function Reply(ByVal window As String, ByVal answer As Action(Of Form)) As Tuple(Of String, Action(Of Form))
+        Return Tuple.Create(window, answer)
+    End Function
+
+    Public Sub Run(ByVal act As Action, ByVal ParamArray replies() As Tuple(Of String, Action(Of Form)))
+        Dim answered As New List(Of String)
+        Dim unexpected As New List(Of String)
+        Dim t As New Timer With {.Interval = 60}
+        AddHandler t.Tick, Sub()
+                               Dim open As Form() = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).ToArray
+                               If answered.Count < replies.Length Then
+                                   Dim r = replies(answered.Count)
+                                   Dim found As Form = open.LastOrDefault(Function(f) f.GetType.Name = r.Item1 OrElse f.Text = r.Item1)
+                                   If found IsNot Nothing Then
+                                       answered.Add(r.Item1)
+                                       ' Answered from the message queue, so that a window the answer opens
+                                       ' does not hold up this timer.
+                                       found.BeginInvoke(New MethodInvoker(Sub() r.Item2.Invoke(found)))
+                                       Return
+                                   End If
+                               End If
+                               For Each f As Form In open.Where(Function(x) x.GetType.Name = "MessageBoxForm")
+                                   unexpected.Add(f.Text)
+                                   f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            act()
+            Dim until As Date = Now.AddSeconds(15)
+            While answered.Count < replies.Length AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            End While
+            Pump()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Assert.Equal(replies.Select(Function(r) r.Item1).ToArray, answered.ToArray)
+        Assert.Empty(unexpected)
+    End Sub
+
+    ''' <summary>Lets the message loop run for a moment (timers, Shown, layout).</summary>
+    Public Sub Pump(Optional ByVal ms As Integer = 100)
+        Dim until As Date = Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop While Now < until
+    End Sub
+
+    Public Function Find(Of T As Control)(ByVal parent As Control, Optional ByVal text As String = Nothing) As T
+        For Each c As Control In parent.Controls
+            If TypeOf c Is T AndAlso (text Is Nothing OrElse c.Text = text) Then Return CType(c, T)
+            Dim inner As T = Find(Of T)(c, text)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Clicks the button with this text (a message box's Yes, No or OK).</summary>
+    Public Function Click(ByVal text As String) As Action(Of Form)
+        Return Sub(f) Find(Of Button)(f, text).PerformClick()
+    End Function
+
+    ''' <summary>Answers an InputBox.</summary>
+    Public Function Typing(ByVal value As String) As Action(Of Form)
+        Return Sub(f)
+                   Find(Of TextBox)(f).Text = value
+                   Find(Of Button)(f, "OK").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Answers an open file dialog with this file.</summary>
+    Public Function Choosing(ByVal file As String) As Action(Of Form)
+        Return Sub(f)
+                   Find(Of ComboBox)(f, "").Text = file
+                   Find(Of Button)(f, "Open").PerformClick()
+               End Sub
+    End Function
+
+End Module
