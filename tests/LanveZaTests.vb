@@ -7,7 +7,7 @@ Imports Xunit
 ''' LanveZa as the program joins it: Form1 is My.Forms' Form1, started behind the activation dialog,
 ''' and every command goes through its menus.
 ''' </summary>
-Public Class LanveZaTests
+Partial Public Class LanveZaTests
     Implements IDisposable
 
     Protected ReadOnly defdir As String = GetPath(PathType.DocQnDir, True)

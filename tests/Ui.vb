@@ -14,7 +14,11 @@ Public Module Ui
         Return Tuple.Create(window, answer)
     End Function
 
+    ''' <summary>The texts of the message boxes answered by the last Run.</summary>
+    Public ReadOnly Said As New List(Of String)
+
     Public Sub Run(ByVal act As Action, ByVal ParamArray replies() As Tuple(Of String, Action(Of Form)))
+        Said.Clear()
         Dim answered As New List(Of String)
         Dim unexpected As New List(Of String)
         Dim t As New Timer With {.Interval = 60}
@@ -25,9 +29,19 @@ Public Module Ui
                                    Dim found As Form = open.LastOrDefault(Function(f) f.GetType.Name = r.Item1 OrElse f.Text = r.Item1)
                                    If found IsNot Nothing Then
                                        answered.Add(r.Item1)
+                                       If found.GetType.Name = "MessageBoxForm" Then
+                                           Said.Add(CStr(found.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(found)))
+                                       End If
                                        ' Answered from the message queue, so that a window the answer opens
                                        ' does not hold up this timer.
-                                       found.BeginInvoke(New MethodInvoker(Sub() r.Item2.Invoke(found)))
+                                       found.BeginInvoke(New MethodInvoker(Sub()
+                                                                               Try
+                                                                                   r.Item2.Invoke(found)
+                                                                               Catch ex As Exception
+                                                                                   unexpected.Add(r.Item1 & ": " & ex.Message)
+                                                                                   found.Close()
+                                                                               End Try
+                                                                           End Sub))
                                        Return
                                    End If
                                End If

@@ -282,4 +282,197 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub undos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles undos.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.Undo()
+    End Sub
+
+    Private Sub redos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles redos.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.Redo()
+    End Sub
+
+    Private Sub cuts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cuts.Click, cuts2.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.Cut()
+    End Sub
+
+    Private Sub copys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copys.Click, copys2.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.Copy()
+    End Sub
+
+    Private Sub pastes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pastes.Click, pastes2.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.Paste()
+    End Sub
+
+    Private Sub clears_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clears.Click, clears2.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.SelectedText = ""
+    End Sub
+
+    Private Sub selects_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selects.Click, selects2.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.SelectAll()
+    End Sub
+
+    Private Sub clearclip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearclip.Click
+        Try
+            Clipboard.Clear()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub txtfont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfont.Click, txtfont2.Click
+        Try
+            If ActiveNote() IsNot Nothing AndAlso FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ActiveNote.SelectionFont = FontDialog1.Font
+                ActiveNote.SelectionColor = FontDialog1.Color
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub highlighter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles highlighter.Click
+        If ActiveNote() IsNot Nothing Then ActiveNote.SelectionBackColor = ColorDialog1.Color
+    End Sub
+
+    Private Sub highlightcolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles highlightcolor.Click
+        Try
+            If ActiveNote() IsNot Nothing AndAlso ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ActiveNote.SelectionBackColor = ColorDialog1.Color
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub txtparagraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtparagraph.Click, txtparagraph2.Click
+        If ActiveNote() Is Nothing Then Exit Sub
+        Select Case InputBox("Align the selected paragraph(s): Left, Center or Right", "Paragraph").Trim.ToLower
+            Case "left"
+                ActiveNote.SelectionAlignment = HorizontalAlignment.Left
+            Case "center"
+                ActiveNote.SelectionAlignment = HorizontalAlignment.Center
+            Case "right"
+                ActiveNote.SelectionAlignment = HorizontalAlignment.Right
+        End Select
+    End Sub
+
+    Private Sub txtfind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfind.Click, txtfind2.Click
+        Try
+            If ActiveNote() Is Nothing Then Exit Sub
+            Dim what As String = InputBox("Find what:", "Find")
+            If what = "" Then Exit Sub
+            Dim at As Integer = ActiveNote.SelectionStart + ActiveNote.SelectionLength
+            If at < ActiveNote.TextLength Then at = ActiveNote.Find(what, at, RichTextBoxFinds.None) Else at = -1
+            If at >= 0 Then
+                ActiveNote.Select(at, what.Length)
+                ActiveNote.ScrollToCaret()
+            Else
+                MessageBox.Show("No more matches found for """ & what & """.", "Find", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub findreplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles findreplace.Click, findreplace2.Click
+        Try
+            If ActiveNote() Is Nothing Then Exit Sub
+            Dim what As String = InputBox("Find what:", "Find and Replace")
+            If what = "" Then Exit Sub
+            Dim replacement As String = InputBox("Replace """ & what & """ with:", "Find and Replace")
+            Dim count As Integer = 0
+            Dim at As Integer = ActiveNote.Find(what, 0, RichTextBoxFinds.None)
+            While at >= 0
+                ActiveNote.Select(at, what.Length)
+                ActiveNote.SelectedText = replacement
+                count += 1
+                at = at + replacement.Length
+                If at >= ActiveNote.TextLength Then Exit While
+                at = ActiveNote.Find(what, at, RichTextBoxFinds.None)
+            End While
+            MessageBox.Show(count & " occurrence(s) replaced.", "Find and Replace", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub findfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles findfile.Click
+        Try
+            Dim name As String = InputBox("Find the documents whose names contain:", "Find File")
+            If name = "" Then Exit Sub
+            Dim found As Boolean = False
+            For Each f As String In My.Computer.FileSystem.GetFiles(defdir)
+                If IO.Path.GetFileName(f).ToLower.Contains(name.ToLower) Then
+                    OpenNote(f)
+                    found = True
+                End If
+            Next
+            If found = False Then
+                MessageBox.Show("No document matches """ & name & """.", "Find File", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub insertimg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles insertimg.Click
+        Try
+            If ActiveNote() Is Nothing Then Exit Sub
+            OpenFileDialog2.Filter = "Images (*.bmp;*.gif;*.jpg;*.jpeg;*.png)|*.bmp;*.gif;*.jpg;*.jpeg;*.png"
+            If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Clipboard.SetImage(Image.FromFile(OpenFileDialog2.FileName))
+                ActiveNote.Paste()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Dim printfrom As Integer
+
+    ''' <summary>
+    ''' Print and Print Preview both print richtextbox2, which holds a copy of the active note.
+    ''' </summary>
+    Private Function CopyForPrint() As Boolean
+        If ActiveNote() Is Nothing Then Return False
+        richtextbox2.Rtf = ActiveNote.Rtf
+        Return True
+    End Function
+
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        Try
+            If CopyForPrint() AndAlso PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                PrintDocument1.Print()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub btnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintPreview.Click
+        Try
+            If CopyForPrint() Then
+                PrintPreviewDialog1.ShowDialog()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub btnPageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPageSetup.Click
+        Try
+            PageSetupDialog1.ShowDialog()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        printfrom = 0
+    End Sub
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        printfrom = richtextbox2.Print(printfrom, richtextbox2.TextLength, e)
+        e.HasMorePages = printfrom < richtextbox2.TextLength
+    End Sub
+
 End Class
