@@ -14,6 +14,7 @@ Partial Public Class LanveZaTests
     Protected ReadOnly backup As String = GetPath(PathType.DocCompanyDir, True) & "\Lanrora QuickNotes Backup.rtf"
 
     Public Sub New()
+        LanveZa.My.Settings.Reset()
         For Each f As String In My.Computer.FileSystem.GetFiles(defdir)
             File.Delete(f)
         Next

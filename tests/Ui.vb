@@ -29,9 +29,7 @@ Public Module Ui
                                    Dim found As Form = open.LastOrDefault(Function(f) f.GetType.Name = r.Item1 OrElse f.Text = r.Item1)
                                    If found IsNot Nothing Then
                                        answered.Add(r.Item1)
-                                       If found.GetType.Name = "MessageBoxForm" Then
-                                           Said.Add(CStr(found.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(found)))
-                                       End If
+                                       If found.GetType.Name = "MessageBoxForm" Then Said.Add(Message(found))
                                        ' Answered from the message queue, so that a window the answer opens
                                        ' does not hold up this timer.
                                        found.BeginInvoke(New MethodInvoker(Sub()
@@ -46,7 +44,7 @@ Public Module Ui
                                    End If
                                End If
                                For Each f As Form In open.Where(Function(x) x.GetType.Name = "MessageBoxForm")
-                                   unexpected.Add(f.Text)
+                                   unexpected.Add(f.Text & ": " & Message(f))
                                    f.Close()
                                Next
                            End Sub
@@ -63,9 +61,13 @@ Public Module Ui
             t.Stop()
             t.Dispose()
         End Try
-        Assert.Equal(replies.Select(Function(r) r.Item1).ToArray, answered.ToArray)
         Assert.Empty(unexpected)
+        Assert.Equal(replies.Select(Function(r) r.Item1).ToArray, answered.ToArray)
     End Sub
+
+    Private Function Message(ByVal box As Form) As String
+        Return CStr(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+    End Function
 
     ''' <summary>Lets the message loop run for a moment (timers, Shown, layout).</summary>
     Public Sub Pump(Optional ByVal ms As Integer = 100)

@@ -101,6 +101,9 @@ Partial Public Class Form1
         note.BackColor = RichTextBox1.BackColor
         note.ContextMenuStrip = rtfctxmenu
         note.Dock = DockStyle.Fill
+        note.Font = My.Settings.deffont
+        note.ForeColor = My.Settings.defforecolor
+        SetUpNote(note)
         AddHandler note.TextChanged, AddressOf note_TextChanged
         Dim page As New TabPage(title)
         page.Tag = path
@@ -473,6 +476,225 @@ Partial Public Class Form1
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         printfrom = richtextbox2.Print(printfrom, richtextbox2.TextLength, e)
         e.HasMorePages = printfrom < richtextbox2.TextLength
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ShowSettings()
+            ApplySettings()
+            If My.Settings.loadfiles = True Then
+                For Each f As String In My.Computer.FileSystem.GetFiles(defdir)
+                    OpenNote(f)
+                Next
+                TabControl1.SelectedTab = TabPage1
+            End If
+            WebBrowser1.Navigate("http://quicknoteshelp.example/")
+            WebBrowser2.Navigate("http://support-portal.example/feedback.aspx")
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the kept user information and application settings on the Start Page.
+    ''' </summary>
+    Private Sub ShowSettings()
+        nametxtbox.Text = My.Settings.username
+        emailtxtbox.Text = My.Settings.useremail
+        homephtxtbox.Text = My.Settings.homephone
+        workphtxtbox.Text = My.Settings.workphone
+        cellphtxtbox.Text = My.Settings.cellphone
+        streettxtbox.Text = My.Settings.street
+        citytxtbox.Text = My.Settings.city
+        statetxtbox.Text = My.Settings.state
+        countrytxtbox.Text = My.Settings.country
+        ziptxtbox.Text = My.Settings.zip
+        loadfiles.Checked = My.Settings.loadfiles
+        accepttab.Checked = My.Settings.accepttab
+        dragdropitem.Checked = My.Settings.dragdrop
+        wordwrap.Checked = My.Settings.wordwrap
+        detecturl.Checked = My.Settings.detecturl
+        controlboxchk.Checked = My.Settings.controlbox
+        deffontnametxtbox.Text = My.Settings.deffont.Name
+        deffontsizetxtbox.Text = My.Settings.deffont.Size
+        defforecolortxtbox.Text = ColorTranslator.ToHtml(My.Settings.defforecolor)
+    End Sub
+
+    Private Sub ApplySettings()
+        Me.ControlBox = My.Settings.controlbox
+        For Each page As TabPage In TabControl1.TabPages
+            If page IsNot TabPage1 Then SetUpNote(page.Controls(0))
+        Next
+    End Sub
+
+    Private Sub SetUpNote(ByVal note As RichTextBox)
+        note.AcceptsTab = My.Settings.accepttab
+        note.EnableAutoDragDrop = My.Settings.dragdrop
+        note.WordWrap = My.Settings.wordwrap
+        note.DetectUrls = My.Settings.detecturl
+        note.ReadOnly = read.Checked
+    End Sub
+
+    Private Sub TabPage1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage1.Enter
+        Try
+            ShowSettings()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub savesetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savesetting.Click
+        Try
+            My.Settings.deffont = New Font(deffontnametxtbox.Text, CSng(deffontsizetxtbox.Text))
+            My.Settings.defforecolor = ColorTranslator.FromHtml(defforecolortxtbox.Text)
+            My.Settings.username = nametxtbox.Text
+            My.Settings.useremail = emailtxtbox.Text
+            My.Settings.homephone = homephtxtbox.Text
+            My.Settings.workphone = workphtxtbox.Text
+            My.Settings.cellphone = cellphtxtbox.Text
+            My.Settings.street = streettxtbox.Text
+            My.Settings.city = citytxtbox.Text
+            My.Settings.state = statetxtbox.Text
+            My.Settings.country = countrytxtbox.Text
+            My.Settings.zip = ziptxtbox.Text
+            My.Settings.loadfiles = loadfiles.Checked
+            My.Settings.accepttab = accepttab.Checked
+            My.Settings.dragdrop = dragdropitem.Checked
+            My.Settings.wordwrap = wordwrap.Checked
+            My.Settings.detecturl = detecturl.Checked
+            My.Settings.controlbox = controlboxchk.Checked
+            My.Settings.Save()
+            ApplySettings()
+            MessageBox.Show("Your settings have been saved.", "Settings Saved", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub deffontbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles deffontbttn.Click
+        Try
+            If FontDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
+                deffontnametxtbox.Text = FontDialog2.Font.Name
+                deffontsizetxtbox.Text = FontDialog2.Font.Size
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub defforecolorbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles defforecolorbttn.Click
+        Try
+            If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+                defforecolortxtbox.Text = ColorTranslator.ToHtml(ColorDialog1.Color)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub WebBrowser_Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles WebBrowser1.Navigating, WebBrowser2.Navigating
+        progressbar2.Visible = True
+        If sender Is WebBrowser1 Then
+            refreshbttn.Enabled = False
+            stopbttn.Enabled = True
+        End If
+    End Sub
+
+    Private Sub WebBrowser_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted, WebBrowser2.DocumentCompleted
+        progressbar2.Visible = False
+        refreshbttn.Enabled = True
+        stopbttn.Enabled = False
+        backbttn.Enabled = WebBrowser1.CanGoBack
+        fwdbttn.Enabled = WebBrowser1.CanGoForward
+    End Sub
+
+    Private Sub backbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles backbttn.Click
+        WebBrowser1.GoBack()
+    End Sub
+
+    Private Sub fwdbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fwdbttn.Click
+        WebBrowser1.GoForward()
+    End Sub
+
+    Private Sub stopbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopbttn.Click
+        WebBrowser1.Stop()
+        progressbar2.Visible = False
+        refreshbttn.Enabled = True
+    End Sub
+
+    Private Sub refreshbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshbttn.Click
+        WebBrowser1.Refresh()
+    End Sub
+
+    Private Sub showapp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showapp.Click
+        Me.Show()
+        Me.Activate()
+    End Sub
+
+    Private Sub hideapp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hideapp.Click
+        Me.Hide()
+    End Sub
+
+    Private Sub read_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles read.Click
+        Try
+            If read.Checked = True AndAlso My.Settings.password <> "" _
+               AndAlso InputBox("Enter the password to leave Read-Only Mode.", "Read-Only Mode") <> My.Settings.password Then
+                MessageBox.Show("Incorrect password.", "Read-Only Mode", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            read.Checked = Not read.Checked
+            ApplySettings()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub newpass_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newpass.Click
+        Try
+            If My.Settings.password <> "" AndAlso InputBox("Enter the current password.", "Set New Password") <> My.Settings.password Then
+                MessageBox.Show("Incorrect password.", "Set New Password", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            Dim password As String = InputBox("Enter the new password.", "Set New Password")
+            If password <> "" Then
+                My.Settings.password = password
+                My.Settings.Save()
+                MessageBox.Show("The new password has been set.", "Set New Password", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub showtop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showtop.Click
+        showtop.Checked = Not showtop.Checked
+        Me.TopMost = showtop.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Puts the application settings back to their defaults; user information, the password and
+    ''' the activation are kept.
+    ''' </summary>
+    Private Sub restoredef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles restoredef.Click
+        Try
+            If MessageBox.Show("The application settings will be restored to their defaults. Do you want to continue?", "Confirm Action", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
+                Dim kept() As String = {"username", "useremail", "homephone", "workphone", "cellphone", "street", "city", "state", "country", "zip", "password", "activate"}
+                Dim values() As Object = kept.Select(Function(name) My.Settings(name)).ToArray
+                My.Settings.Reset()
+                For i As Integer = 0 To kept.Length - 1
+                    My.Settings(kept(i)) = values(i)
+                Next
+                My.Settings.Save()
+                ShowSettings()
+                ApplySettings()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub aboutapp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aboutapp.Click
+        MessageBox.Show(My.Application.Info.Title & vbNewLine & "Version " & My.Application.Info.Version.ToString, "About", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 End Class
