@@ -42,6 +42,7 @@ Public Class Dialog1
             If addnew = True Then
                 Me.Text = "SydaVan Contacts (Beta) (New Contact)"
                 Me.ContactsBindingSource.AddNew()
+                Me.ContactsBindingSource.Position = Me.ContactsBindingSource.Count - 1 ' Mono's AddNew does not move to the new row.
 
 
             ElseIf addnew = False Then
@@ -125,7 +126,7 @@ Public Class Dialog1
 
 
     Private Function createcontactdetails(ByVal Renamed As Boolean) As Boolean
-        Dim originaldata As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.ContactsFolder, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
+        Dim originaldata As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
         Dim tempdata As String = Form1.tempdir & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
@@ -345,7 +346,7 @@ Public Class Dialog1
         Try
             Select Case Me.addnew
                 Case True
-                    Me.OpenedContactPath = PathGen.Generator.GetPath(PathGen.Generator.PathType.ContactsFolder, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
+                    Me.OpenedContactPath = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
                     If File.Exists(OpenedContactPath) = False AndAlso String.IsNullOrEmpty(Me.CreatedUnderTxtBox.Text.Trim) = False AndAlso String.IsNullOrEmpty(Me.SaveContactAsTxtBox.Text.Trim) = False Then
 
@@ -387,7 +388,7 @@ Public Class Dialog1
 
                         ElseIf groupcheck = 0 AndAlso (namecheck <> 0 OrElse namecheck = 1) Then
                             'Here we are creating the contact under a different group with the same name as origional.
-                            Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.ContactsFolder, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.CurrentContact.Name.Trim & ".icontact"
+                            Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.CurrentContact.Name.Trim & ".icontact"
 
                             Select Case File.Exists(newpath)
                                 Case False
@@ -407,7 +408,7 @@ Public Class Dialog1
 
                         ElseIf (groupcheck = 1 OrElse groupcheck <> 0) AndAlso namecheck = 0 Then
                             'Here we are changing the name of the contact but the group name remains the same
-                            Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.ContactsFolder, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
+                            Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
                             Select Case File.Exists(newpath)
                                 Case False
@@ -428,7 +429,7 @@ Public Class Dialog1
                         ElseIf (groupcheck = 1 OrElse groupcheck <> 0) AndAlso (namecheck <> 0 OrElse namecheck = 1) Then
                             'Here we are changing the name and group under which the contact should be created
 
-                            Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.ContactsFolder, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
+                            Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
                             Select Case File.Exists(newpath)
                                 Case False

@@ -37,6 +37,7 @@ Public Class Dialog2
             ' AddNew creates a pending row, and the bound text box then edits it. Setting the flag
             ' makes the timer show the text box.
             GroupsBindingSource.AddNew()
+            GroupsBindingSource.Position = GroupsBindingSource.Count - 1 ' Mono's AddNew does not move to the new row.
             GroupNameTextBox.Focus()
             addinggroup = True
         Catch ex As Exception
@@ -47,8 +48,8 @@ Public Class Dialog2
     Private Sub savebttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savebttn.Click
         ' Both paths use the Groups root. The first uses the trimmed new name, the second the name
         ' saved when renaming started.
-        Dim path As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.Groups, True) & "\" & GroupNameTextBox.Text.Trim
-        Dim beforerenamepathh As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.Groups, True) & "\" & beforerename
+        Dim path As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & GroupNameTextBox.Text.Trim
+        Dim beforerenamepathh As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & beforerename
 
 
         Try
@@ -204,7 +205,7 @@ Public Class Dialog2
 
                 ' The path is built before RemoveCurrent, because after removal the bound text box
                 ' shows the next row's name.
-                Dim pathF As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.Groups, True) & "\" & GroupNameTextBox.Text.Trim
+                Dim pathF As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & GroupNameTextBox.Text.Trim
 
                 If MessageBox.Show("Deleting this group will delete all contacts under this group. Do you want to proceed?", "Confirm Action", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
 
@@ -257,7 +258,7 @@ Public Class Dialog2
     Private Sub Closebttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closebttn.Click
         Try
             If Dialog1Visible = True And GroupNameListBox.SelectedItems.Count > 0 Then
-                Dim path As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.Groups, True) & "\" & GroupNameTextBox.Text.Trim
+                Dim path As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & GroupNameTextBox.Text.Trim
                 If IO.Directory.Exists(path) Then
                     ' Hand the selected group name back to the contact editor before closing.
                     Dialog1.CreatedUnderTxtBox.Text = GroupNameTextBox.Text

@@ -5,9 +5,9 @@ Imports System.Data
 Imports Contact
 
 Public Class Form1
-    Public DestDbPath As String = GetPath(PathType.WriteAccessible, True) + "\Contacts" + My.Application.Info.Version.ToString + ".mdf"
-    Public SourceDbPath As String = GetPath(PathType.BinPath, False) + "\Contacts.mdf"
-    Public tempdir As String = GetPath(PathType.TempDir, True)
+    Public DestDbPath As String = GetPath(PathType.DocCmContactsDir, True) + "\Contacts" + My.Application.Info.Version.ToString + ".mdf"
+    Public SourceDbPath As String = GetPath(PathType.SysCmDir, False) + "\Contacts.mdf"
+    Public tempdir As String = GetPath(PathType.DocCmTempDir, True)
     ''' <summary>
     ''' This is built once, when the field is initialised. Changing DestDbPath afterwards does not
     ''' update it.
@@ -23,7 +23,7 @@ Public Class Form1
         ' Example: CreatedUnder "Family" and SavedAs "jane" give "<writable
         ' folder>\Family\jane.icontact". With no current row, currentRow is Nothing and this line
         ' throws, so callers must wrap the call in a Try.
-        Return GetPath(PathType.WriteAccessible, True) + "\" & currentRow.Item("CreatedUnder") & "\" & currentRow.Item("SavedAs") & ".icontact"
+        Return GetPath(PathType.DocCmContactsDir, True) + "\" & currentRow.Item("CreatedUnder") & "\" & currentRow.Item("SavedAs") & ".icontact"
     End Function
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -153,7 +153,7 @@ Public Class Form1
                     ' Fill.
                     ContactsBindingSource.RemoveCurrent()
                     ContactsBindingSource.EndEdit()
-                    My.Computer.FileSystem.DeleteFile(path, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(path, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
                     ContactsTableAdapter.Update(Me.ContactsDataSet.Contacts)
                 End If
             End If
