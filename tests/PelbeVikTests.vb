@@ -33,7 +33,10 @@ Public Class PelbeVikTests
             t.Dispose()
         Next
         Forms.Form1.Close()
-        Forms.Form1.Dispose()
+        Forms.Form1 = Nothing
+        Forms.Dialog3 = Nothing
+        Forms.Form2 = Nothing
+        Forms.Form3 = Nothing
     End Sub
 
 #Region "Helpers"
@@ -179,9 +182,15 @@ Public Class PelbeVikTests
                End Sub
     End Function
 
+    ' Shows Form1 as the program does, past the activation dialog (Close).
     Private Sub ShowForm1()
+        Answer(Sub(f) Click(DirectCast(f, PelbeVik.Dialog3).Cancelbttn))
         Forms.Form1.Show()
-        Application.DoEvents()
+        For i As Integer = 1 To 300
+            If Seen.Count > 0 Then Exit For
+            Pump()
+        Next
+        Seen.Clear()
     End Sub
 
 #End Region
@@ -200,12 +209,13 @@ Public Class PelbeVikTests
         PelbeVik.My.MySettings.Default.f1height = 500
         Dim listed As String = Nothing, bounds As Rectangle
         StartTimer(Sub()
-                       If Not Forms.Form1.Visible OrElse listed IsNot Nothing Then Return
+                       If Not Forms.Form1.Visible OrElse Seen.Count = 0 OrElse Forms.Dialog3.Visible OrElse listed IsNot Nothing Then Return
                        listed = Column(Forms.Form1.ContactsDataSet.Groups, "GroupName") & "/" & Column(Forms.Form1.ContactsDataSet.Contacts, "SavedAs")
                        bounds = Forms.Form1.Bounds
                        Forms.Form1.Size = New Size(800, 600)
                        Forms.Form1.Close()
                    End Sub, 50)
+        Answer(Sub(f) Click(DirectCast(f, PelbeVik.Dialog3).Cancelbttn))
         PelbeVik.My.MyProject.Application.Run(New String() {})
 
         Xunit.Assert.Equal("Family/jane", listed)
@@ -475,6 +485,42 @@ Public Class PelbeVikTests
 
         Xunit.Assert.Equal({"Confirm Action", "Error"}, Seen)
         Xunit.Assert.Equal(0, Count(""))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub SupportShowsContactUsAndTheAboutBoxThenTheFirstTab()
+        Serve("http://support-portal.example/feedback.aspx", "<html><body>Tell us</body></html>")
+        ShowForm1()
+        Click(Forms.Form1.supportbttn)
+        Dim support As PelbeVik.Form3 = Forms.Form3
+        support.TabControl1.SelectedTab = support.TabPage2
+        Xunit.Assert.True(Until(Function() support.WebBrowser1.DocumentText.Contains("Tell us")))
+        Answer(Sub(f) Click(DirectCast(f, PelbeVik.AboutBox1).OKButton))
+        support.TabControl1.SelectedTab = support.TabPage3
+        Xunit.Assert.True(Until(Function() support.TabControl1.SelectedTab Is support.TabPage1))
+        Xunit.Assert.Equal({"About SydaVan Contacts"}, Seen)
+        support.Close()
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub ActivationRefusesEveryKeyAndBuyKeyOpensForm2()
+        Answer(Sub(f)
+                   Dim d As PelbeVik.Dialog3 = DirectCast(f, PelbeVik.Dialog3)
+                   For Each box As TextBox In {d.code1, d.code2, d.code3, d.code4, d.code5}
+                       box.Text = "ABCDE"
+                   Next
+                   Pump()
+                   Answer(Box(DialogResult.OK))
+                   Click(d.activatebttn)
+                   Answer(Box(DialogResult.OK))
+                   Click(d.getkeybttn)
+                   Forms.Form2.Close()
+                   Click(d.Cancelbttn)
+               End Sub)
+        Forms.Form1.Show()
+        Xunit.Assert.True(Until(Function() Seen.Count = 3 AndAlso Not Forms.Dialog3.Visible))
+        Xunit.Assert.Equal({"SydaVan Contacts (Beta) - Product Activation", "Invalid Product Key", "Product Activation Instructions"}, Seen)
+        Xunit.Assert.False(PelbeVik.My.Settings.activate)
     End Sub
 
 End Class

@@ -227,4 +227,14 @@ Public Class Form1
             MessageBox.Show("Operation Failed." + vbNewLine + ex.Message, "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
+
+    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        Try
+            If apperror = False AndAlso My.Settings.activate = False Then
+                Dialog3.ShowDialog()
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Operation Failed." + vbNewLine + ex.Message, "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
 End Class
