@@ -7,11 +7,15 @@ Imports System.Net.Sockets
 ''' </summary>
 Public Module Sites
 
-    Public ReadOnly Pages As New Concurrent.ConcurrentDictionary(Of String, String)
+    Public ReadOnly Pages As New Concurrent.ConcurrentDictionary(Of String, Byte())
     Private listener As TcpListener
 
     Public Sub Serve(ByVal url As String, ByVal html As String)
-        Pages(New Uri(url).AbsoluteUri) = html
+        Serve(url, Text.Encoding.UTF8.GetBytes(html))
+    End Sub
+
+    Public Sub Serve(ByVal url As String, ByVal content As Byte())
+        Pages(New Uri(url).AbsoluteUri) = content
         If listener IsNot Nothing Then Return
         listener = New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
@@ -28,8 +32,8 @@ Public Module Sites
                 Dim url As String = New Uri(reader.ReadLine().Split(" "c)(1)).AbsoluteUri
                 Do While reader.ReadLine() <> ""
                 Loop
-                Dim page As String = Nothing
-                Dim body As Byte() = If(Pages.TryGetValue(url, page), Text.Encoding.UTF8.GetBytes(page), New Byte() {})
+                Dim page As Byte() = Nothing
+                Dim body As Byte() = If(Pages.TryGetValue(url, page), page, New Byte() {})
                 Dim head As Byte() = Text.Encoding.ASCII.GetBytes(If(page Is Nothing, "HTTP/1.1 404 Not Found", "HTTP/1.1 200 OK") & vbCrLf &
                                                                 "Content-Length: " & body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf)
                 stream.Write(head, 0, head.Length)

@@ -92,6 +92,11 @@ Public Module Ui
         Return Sub(f) Find(Of Button)(f, text).PerformClick()
     End Function
 
+    ''' <summary>Clicks a link label's first link.</summary>
+    Public Sub ClickLink(ByVal label As LinkLabel)
+        label.GetType.GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(label, {New LinkLabelLinkClickedEventArgs(label.Links(0))})
+    End Sub
+
     ''' <summary>Answers an InputBox.</summary>
     Public Function Typing(ByVal value As String) As Action(Of Form)
         Return Sub(f)

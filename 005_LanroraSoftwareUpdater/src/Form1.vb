@@ -13,7 +13,7 @@ Public Class Form1
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            If Not System.IO.Directory.Exists(PathGen.Generator.GetPath(PathGen.Generator.PathType.dlocal, False)) = True Then
+            If Not System.IO.Directory.Exists(PathGen.Generator.GetPath(PathGen.Generator.PathType.SysSuDir, False)) = True Then
                 MessageBox.Show("Program files not found. Re-install the application.", "Files Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 System.Windows.Forms.Application.Exit()
             End If
@@ -111,7 +111,7 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
 
             If isExists.GetLength(0) = 0 Then
 
-                Process.Start(PathGen.Generator.GetPath(PathGen.Generator.PathType.qapp, False))
+                Process.Start(PathGen.Generator.GetPath(PathGen.Generator.PathType.SysQnExe, False))
             ElseIf isExists.GetLength(0) > 0 Then
 
                 MessageBox.Show("Lanrora QuickNotes is already running.", "Application Running", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -157,7 +157,7 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
 
             If isExists.GetLength(0) = 0 Then
 
-                Process.Start(PathGen.Generator.GetPath(PathGen.Generator.PathType.cmapp, False))
+                Process.Start(PathGen.Generator.GetPath(PathGen.Generator.PathType.SysCmExe, False))
             ElseIf isExists.GetLength(0) > 0 Then
 
                 MessageBox.Show("SydaVan Contacts is already running.", "Application Running", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -195,19 +195,19 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
             Me.ProgressBar1.Value = 0
             updatechecklabel.Visible = False
             If (Me.WebBrowser1.Document.Body.InnerText.Contains("You are connected to SydaVan's server")) Then
-                If (Me.WebBrowser1.DocumentText.Contains("Lanrora QuickNotes" + Me.qnlistview.Items(0).SubItems(0).Text) = True) Then
-                    Me.qnlistview.Items(0).SubItems(0).Text = "NO"
+                If (Me.WebBrowser1.DocumentText.Contains("Lanrora QuickNotes" + Me.qnlistview.Items(0).SubItems(2).Text) = True) Then
+                    Me.qnlistview.Items(0).SubItems(1).Text = "NO"
 
-                ElseIf (Me.WebBrowser1.Document.Body.InnerText.Contains("Lanrora QuickNotes" + Me.qnlistview.Items(0).SubItems(0).Text) = False) Then
-                    Me.qnlistview.Items(0).SubItems(0).Text = "YES"
+                ElseIf (Me.WebBrowser1.Document.Body.InnerText.Contains("Lanrora QuickNotes" + Me.qnlistview.Items(0).SubItems(2).Text) = False) Then
+                    Me.qnlistview.Items(0).SubItems(1).Text = "YES"
                     updatecount = updatecount + 1
                     Dialog2.ListBox1.Items.Add("LanveZa(New Version)")
 
                 End If
-                If (Me.WebBrowser1.Document.Body.InnerText.Contains("SydaVan Contacts" + Me.cmlistview.Items(0).SubItems(0).Text) = True) Then
-                    Me.cmlistview.Items(0).SubItems(0).Text = "NO"
-                ElseIf (Me.WebBrowser1.Document.Body.InnerText.Contains("SydaVan Contacts" + Me.cmlistview.Items(0).SubItems(0).Text) = False) Then
-                    Me.cmlistview.Items(0).SubItems(0).Text = "YES"
+                If (Me.WebBrowser1.Document.Body.InnerText.Contains("SydaVan Contacts" + Me.cmlistview.Items(0).SubItems(2).Text) = True) Then
+                    Me.cmlistview.Items(0).SubItems(1).Text = "NO"
+                ElseIf (Me.WebBrowser1.Document.Body.InnerText.Contains("SydaVan Contacts" + Me.cmlistview.Items(0).SubItems(2).Text) = False) Then
+                    Me.cmlistview.Items(0).SubItems(1).Text = "YES"
                     updatecount = updatecount + 1
                     Dialog2.ListBox1.Items.Add("SydaVan Contacts(New Version)")
 
@@ -226,8 +226,8 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
                     Me.installupdatesbttn.Enabled = False
                 End If
             ElseIf Not (Me.WebBrowser1.Document.Body.InnerText.Contains("You are connected to SydaVan's server")) Then
-                Me.qnlistview.Items(0).SubItems(0).Text = "DISCONNECTED"
-                Me.cmlistview.Items(0).SubItems(0).Text = "DISCONNECTED"
+                Me.qnlistview.Items(0).SubItems(1).Text = "DISCONNECTED"
+                Me.cmlistview.Items(0).SubItems(1).Text = "DISCONNECTED"
                 Me.updatestatuslabel.Text = "You are not connected to the Internet"
                 If Me.installupdatesbttn.Enabled = True Then
                     Me.installupdatesbttn.Enabled = False
@@ -266,8 +266,8 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
             updatechecklabel.Visible = True
             Me.installupdatesbttn.Enabled = False
             Me.updatestatuslabel.Text = "Checking for Updates..."
-            Me.qnlistview.Items(0).SubItems(0).Text = "Checking...."
-            Me.cmlistview.Items(0).SubItems(0).Text = "Checking...."
+            Me.qnlistview.Items(0).SubItems(1).Text = "Checking...."
+            Me.cmlistview.Items(0).SubItems(1).Text = "Checking...."
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
