@@ -294,15 +294,27 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cuts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cuts.Click, cuts2.Click
-        If ActiveNote() IsNot Nothing Then ActiveNote.Cut()
+        Try
+            If ActiveNote() IsNot Nothing Then ActiveNote.Cut()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub copys_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copys.Click, copys2.Click
-        If ActiveNote() IsNot Nothing Then ActiveNote.Copy()
+        Try
+            If ActiveNote() IsNot Nothing Then ActiveNote.Copy()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub pastes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pastes.Click, pastes2.Click
-        If ActiveNote() IsNot Nothing Then ActiveNote.Paste()
+        Try
+            If ActiveNote() IsNot Nothing Then ActiveNote.Paste()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub clears_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clears.Click, clears2.Click
@@ -609,21 +621,37 @@ Partial Public Class Form1
     End Sub
 
     Private Sub backbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles backbttn.Click
-        WebBrowser1.GoBack()
+        Try
+            WebBrowser1.GoBack()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub fwdbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fwdbttn.Click
-        WebBrowser1.GoForward()
+        Try
+            WebBrowser1.GoForward()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub stopbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopbttn.Click
-        WebBrowser1.Stop()
-        progressbar2.Visible = False
-        refreshbttn.Enabled = True
+        Try
+            WebBrowser1.Stop()
+            progressbar2.Visible = False
+            refreshbttn.Enabled = True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub refreshbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles refreshbttn.Click
-        WebBrowser1.Refresh()
+        Try
+            WebBrowser1.Refresh()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Operation Failed", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
     End Sub
 
     Private Sub showapp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showapp.Click
