@@ -56,6 +56,32 @@ Partial Public Class LanveZaTests
         Assert.Equal(HorizontalAlignment.Center, n.SelectionAlignment)
     End Sub
 
+    Private Shared Function Sized(ByVal size As String) As Action(Of Form)
+        Return Sub(d)
+                   Dim sizes As ListBox = d.Controls.OfType(Of ListBox).First(Function(l) IsNumeric(l.Text))
+                   sizes.SelectedIndex = sizes.FindStringExact(size)
+                   Click("OK")(d)
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub EachNoteKeepsItsFontWhenAnotherIsChosenLater()
+        Dim f As LanveZa.Form1 = Written("first note")
+        Dim first As RichTextBox = Note(f)
+        first.SelectAll()
+        Run(Sub() f.txtfont.PerformClick(), Reply("Font", Sized("14")))
+        NewNote(f, "second")
+        Note(f).Text = "second note"
+        Note(f).SelectAll()
+        Run(Sub() f.txtfont2.PerformClick(), Reply("Font", Sized("20")))
+        f.TabControl1.SelectedIndex = 1
+        Pump()
+        first.SelectAll()
+        Assert.Equal(14, first.SelectionFont.Size)
+        f.savefile.PerformClick()
+        Assert.Contains("\fs28", File.ReadAllText(defdir & "\note.rtf"))
+    End Sub
+
     <Fact>
     Public Sub FindSelectsEachNextMatchThenSaysThereIsNoMore()
         Dim f As LanveZa.Form1 = Written("one two one")
@@ -104,17 +130,51 @@ Partial Public Class LanveZaTests
         Assert.True(Clipboard.ContainsImage())
     End Sub
 
+    ''' <summary>The number of the last job that the PDF printer took.</summary>
+    Private Shared Function LastJob() As Integer
+        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim jobs As Integer() = Text.RegularExpressions.Regex.Matches(lpstat.StandardOutput.ReadToEnd, "PDF-(\d+)").Cast(Of Text.RegularExpressions.Match).Select(Function(m) CInt(m.Groups(1).Value)).ToArray
+        Return If(jobs.Length = 0, 0, jobs.Max)
+    End Function
+
+    ''' <summary>The lines of the PDF that CUPS-PDF makes of a job, in the printing user's ~/PDF.</summary>
+    Private Shared Function PrintedLines(ByVal job As Integer) As String()
+        Dim home As String = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Dim text As String = ""
+        Assert.True(Until(Function()
+                              Dim pdf As String = Directory.GetFiles(home & "/PDF", "*job_" & job & ".pdf").FirstOrDefault
+                              If pdf Is Nothing Then Return False
+                              Dim pdftotext As Process = Process.Start(New ProcessStartInfo("pdftotext", "-raw """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                              text = pdftotext.StandardOutput.ReadToEnd
+                              pdftotext.WaitForExit()
+                              Return pdftotext.ExitCode = 0
+                          End Function))
+        Return text.Split({vbLf, vbFormFeed}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
     <Fact>
-    Public Sub PrintPreviewShowsTheNotePageByPage()
+    Public Sub PrintPreviewShowsThePagesAndPrintsNothingBeforeOrAfterAPrint()
         Dim f As LanveZa.Form1 = Written(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "line " & i)))
         Dim pages As Integer = 0
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        Dim job As Integer = LastJob()
         Run(Sub() f.btnPrintPreview.PerformClick(), Reply("PrintPreviewDialog", Sub(d) d.Close()))
         Assert.Equal(Note(f).Text, f.richtextbox2.Text.TrimEnd())
         Assert.Equal(2, pages)
-        pages = 0
         Run(Sub() f.btnPrint.PerformClick(), Reply("Print", Click("OK")))
+        Assert.Equal(job + 1, LastJob())
+        pages = 0
+        Run(Sub() f.btnPrintPreview.PerformClick(), Reply("PrintPreviewDialog", Sub(d) d.Close()))
         Assert.Equal(2, pages)
+        Assert.Equal(job + 1, LastJob())
+    End Sub
+
+    <Fact>
+    Public Sub PrintedPagesHoldEveryLineOnceInOrder()
+        Dim lines As String() = Enumerable.Range(1, 151).Select(Function(i) "line " & i).ToArray
+        Dim f As LanveZa.Form1 = Written(String.Join(vbLf, lines))
+        Run(Sub() f.btnPrint.PerformClick(), Reply("Print", Click("OK")))
+        Assert.Equal(lines, PrintedLines(LastJob()))
     End Sub
 
     <Fact>

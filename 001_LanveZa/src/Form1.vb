@@ -336,7 +336,7 @@ Partial Public Class Form1
     Private Sub txtfont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtfont.Click, txtfont2.Click
         Try
             If ActiveNote() IsNot Nothing AndAlso FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ActiveNote.SelectionFont = FontDialog1.Font
+                ActiveNote.SelectionFont = CType(FontDialog1.Font.Clone, Font) ' Mono's FontDialog disposes its Font when it is used again
                 ActiveNote.SelectionColor = FontDialog1.Color
             End If
         Catch ex As Exception
@@ -450,6 +450,7 @@ Partial Public Class Form1
     Private Function CopyForPrint() As Boolean
         If ActiveNote() Is Nothing Then Return False
         richtextbox2.Rtf = ActiveNote.Rtf
+        PrintDocument1.PrintController = New Drawing.Printing.StandardPrintController ' Mono keeps the controller of the last print or preview and uses it again
         Return True
     End Function
 
