@@ -126,11 +126,10 @@ Public Class PelbeVikTests
     End Function
 
     ' A click as the user makes it: the button takes the focus (the text box left behind writes its
-    ' value to the bound row), then clicks.
+    ' value to the bound row), then clicks; when the text box keeps the focus, nothing is clicked.
     Private Shared Sub Click(ByVal b As Control)
         Reveal(b)
-        b.Focus()
-        DirectCast(b, IButtonControl).PerformClick()
+        If b.Focus() Then DirectCast(b, IButtonControl).PerformClick()
     End Sub
 
     ' Brings the tab that holds the control to the front, as the user does before using it.
@@ -159,10 +158,10 @@ Public Class PelbeVikTests
         Return CInt(Run(Forms.Form1.DestDbPath, "SELECT COUNT(*) FROM Contacts" & sql, values))
     End Function
 
-    ' Selects the contact's row in Form1's grid, as a click on it does.
+    ' Selects the contact's row in Form1's grid (the last of that name), as a click on it does.
     Private Sub SelectContact(ByVal name As String)
         Dim grid As DataGridView = Forms.Form1.ContactsDataGridView
-        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(1).Value) = name).Cells(0)
+        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).Last(Function(r) CStr(r.Cells(1).Value) = name).Cells(0)
         Pump()
     End Sub
 
@@ -284,6 +283,29 @@ Public Class PelbeVikTests
 
         Xunit.Assert.Equal({"Contact Groups", "Group Exists"}, Seen)
         Xunit.Assert.Equal("Family", Column(Forms.Form1.ContactsDataSet.Groups, "GroupName"))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub RenamingANewGroupToAnExistingOneIsRefused()
+        Seed("Work")
+        ShowForm1()
+        Answer(Sub(f)
+                   Dim d As PelbeVik.Dialog2 = DirectCast(f, PelbeVik.Dialog2)
+                   Click(d.newgroupbttn)
+                   Type(d.GroupNameTextBox, "Zed")
+                   Click(d.savebttn)
+                   d.GroupNameListBox.SelectedIndex = d.GroupNameListBox.FindStringExact("Zed")
+                   Click(d.editgroupbttn)
+                   Type(d.GroupNameTextBox, "Work")
+                   Answer(Box(DialogResult.OK))
+                   Click(d.savebttn)
+                   Click(d.removegroupbttn)
+                   Click(d.closebttn)
+               End Sub)
+        Click(Forms.Form1.groupsbttn)
+
+        Xunit.Assert.Equal({"Contact Groups", "Group Exists"}, Seen)
+        Xunit.Assert.Equal("Work,Zed", Column(Forms.Form1.ContactsDataSet.Groups, "GroupName"))
     End Sub
 
     <Xunit.Fact>
@@ -444,6 +466,26 @@ Public Class PelbeVikTests
         Xunit.Assert.Equal("Janie", ReadContact("Work", "janet").Details("NickNameTextBox"))
         Xunit.Assert.False(IO.File.Exists(ContactFile("Family", "jane")))
         Xunit.Assert.False(IO.File.Exists(ContactFile("Family", "janet")))
+    End Sub
+
+    <Xunit.Fact>
+    Public Sub MovingAContactToAGroupWhereItsNameIsTakenIsRefused()
+        Seed("Pals", "jane")
+        Seed("Work", "jane")
+        ShowForm1()
+        SelectContact("jane")
+        Answer(Sub(f)
+                   Dim d As PelbeVik.Dialog1 = DirectCast(f, PelbeVik.Dialog1)
+                   Type(d.CreatedUnderTxtBox, "Pals")
+                   Answer(Box(DialogResult.OK))
+                   Click(d.savecontactbttn)
+                   Click(d.Cancel_Button)
+               End Sub)
+        Click(Forms.Form1.opencontactbttn)
+
+        Xunit.Assert.Equal({"SydaVan Contacts (Beta) (jane)", "Contact Exists"}, Seen)
+        Xunit.Assert.Equal(1, Count(" WHERE CreatedUnder = @p0", "Work"))
+        Xunit.Assert.True(IO.File.Exists(ContactFile("Work", "jane")))
     End Sub
 
     <Xunit.Fact>

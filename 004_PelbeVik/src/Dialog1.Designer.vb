@@ -577,7 +577,7 @@ Partial Class Dialog1
         '
         Me.EmailTxtBox2.BackColor = System.Drawing.Color.White
         Me.EmailTxtBox2.Cursor = System.Windows.Forms.Cursors.Default
-        Me.EmailTxtBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ContactsBindingSource, "Email", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.EmailTxtBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ContactsBindingSource, "Email", True))
         Me.EmailTxtBox2.Location = New System.Drawing.Point(93, 108)
         Me.EmailTxtBox2.Name = "EmailTxtBox2"
         Me.EmailTxtBox2.ReadOnly = True
@@ -701,7 +701,7 @@ Partial Class Dialog1
         '
         Me.FullNameTextBox.BackColor = System.Drawing.SystemColors.ButtonHighlight
         Me.FullNameTextBox.Cursor = System.Windows.Forms.Cursors.Arrow
-        Me.FullNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ContactsBindingSource, "FullName", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.FullNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ContactsBindingSource, "FullName", True))
         Me.FullNameTextBox.Location = New System.Drawing.Point(93, 73)
         Me.FullNameTextBox.Name = "FullNameTextBox"
         Me.FullNameTextBox.ReadOnly = True
@@ -750,7 +750,7 @@ Partial Class Dialog1
         '
         'CreatedUnderTxtBox
         '
-        Me.CreatedUnderTxtBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ContactsBindingSource, "CreatedUnder", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.CreatedUnderTxtBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ContactsBindingSource, "CreatedUnder", True))
         Me.CreatedUnderTxtBox.Location = New System.Drawing.Point(120, 57)
         Me.CreatedUnderTxtBox.Name = "CreatedUnderTxtBox"
         Me.CreatedUnderTxtBox.Size = New System.Drawing.Size(100, 20)

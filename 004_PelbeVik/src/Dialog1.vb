@@ -47,6 +47,7 @@ Public Class Dialog1
 
             ElseIf addnew = False Then
                 Me.ContactsBindingSource.Position = Form1.ContactsBindingSource.Position
+                Me.ContactsBindingSource.Current.BeginEdit() ' Mono's CurrencyManager begins an edit only on the first row.
                 Me.Text = "SydaVan Contacts (Beta) (" & Me.ContactsDataSet.Contacts.Rows(Me.ContactsBindingSource.Position).Item("SavedAs") & ")"
                 OpenedContactPath = Form1.CreateContactPath
 
@@ -132,6 +133,7 @@ Public Class Dialog1
 
         Try
             Me.FullNameTextBox.Text = Me.FirstNameTextBox.Text.Trim & " " & Me.MiddleNameTextBox.Text.Trim & " " & Me.LastNameTextBox.Text.Trim
+            Me.ValidateChildren() ' Mono's EndEdit does not write the bound text boxes to the row.
             Me.ContactsBindingSource.EndEdit()
 
             Me.CurrentContact.Details = New Collection

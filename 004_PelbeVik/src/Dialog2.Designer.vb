@@ -90,7 +90,7 @@ Partial Class Dialog2
         '
         'GroupNameTextBox
         '
-        Me.GroupNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.GroupsBindingSource, "GroupName", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.GroupNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.GroupsBindingSource, "GroupName", True))
         Me.GroupNameTextBox.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupNameTextBox.Location = New System.Drawing.Point(0, 0)
         Me.GroupNameTextBox.Name = "GroupNameTextBox"

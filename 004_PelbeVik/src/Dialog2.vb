@@ -59,6 +59,7 @@ Public Class Dialog2
                 ' Write the trimmed name back before EndEdit, so the database row and the folder
                 ' name match exactly.
                 GroupNameTextBox.Text = GroupNameTextBox.Text.Trim
+                Me.ValidateChildren() ' Mono's EndEdit does not write the bound text box to the row.
                 GroupsBindingSource.EndEdit()
                 Try
                     ' The folder is created before the database Update. If Update then throws, the
@@ -187,6 +188,7 @@ Public Class Dialog2
                     ' Put the pre-edit name back into the bound text box. Renaming has not touched
                     ' the folder yet.
                     GroupNameTextBox.Text = beforerename.Trim
+                    Me.ValidateChildren() ' Mono writes a bound text box to the row only on validation.
                     removegroupbttn.Text = "Remove Group"
                     renaming = False
                     Exit Sub
@@ -358,6 +360,7 @@ Public Class Dialog2
             ' restore the text.
             beforerename = GroupNameTextBox.Text.Trim
             renaming = True
+            GroupsBindingSource.Current.BeginEdit() ' Mono's CurrencyManager begins an edit only on the first row.
             GroupNameTextBox.Focus()
         Catch ex As Exception
             MessageBox.Show("Operation Failed." & vbCrLf & ex.Message, "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error)
