@@ -27,6 +27,10 @@ Friend Class EngineProxy
 
     Sub New(serverType As Type)
         MyBase.New(serverType)
+        ' Mono calls a context-bound proxy's method straight on the proxy, not through Invoke, when
+        ' its target context is the caller's; both are Nothing on the finalizer thread (where the
+        ' control calls Shutdown). A context of its own, which no thread enters, keeps every call here.
+        GetType(RealProxy).GetField("_targetContext", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Me, New Contexts.Context)
     End Sub
 
     Public Property TypeName As String Implements IRemotingTypeInfo.TypeName
