@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-
 ''' <summary>LanveZa's editing, formatting, find, insert and printing commands.</summary>
 Partial Public Class LanveZaTests
 

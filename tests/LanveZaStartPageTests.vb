@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-
 ''' <summary>LanveZa's Start Page, help browsers and tray menu.</summary>
 Partial Public Class LanveZaTests
 

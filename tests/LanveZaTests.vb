@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports PathGen.Generator
-Imports Xunit
-
 ''' <summary>
 ''' LanveZa as the program joins it: Form1 is My.Forms' Form1, started behind the activation dialog,
 ''' and every command goes through its menus.

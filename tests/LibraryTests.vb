@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports PathGen.Generator
-Imports Xunit
-
 Public Class PathGenTests
 
     <Fact>

@@ -1,6 +1,3 @@
-Imports System.Net
-Imports System.Net.Sockets
-
 ''' <summary>
 ''' The web as the tests see it: the browser engine stand-in switched on and http_proxy pointed at
 ''' a server on 127.0.0.1 that answers with the pages a test puts here, and 404 for any other.

@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports PathGen.Generator
-Imports Xunit
-
 ''' <summary>
 ''' The updater as the program joins it: My.Forms' Form1 checks the pages served by Sites. Its
 ''' program folder is the test's own while a test runs; one that was there is put back after.

@@ -708,7 +708,10 @@ Partial Public Class Form1
         Try
             If MessageBox.Show("The application settings will be restored to their defaults. Do you want to continue?", "Confirm Action", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                 Dim kept() As String = {"username", "useremail", "homephone", "workphone", "cellphone", "street", "city", "state", "country", "zip", "password", "activate"}
-                Dim values() As Object = kept.Select(Function(name) My.Settings(name)).ToArray
+                Dim values(kept.Length - 1) As Object
+                For i As Integer = 0 To kept.Length - 1
+                    values(i) = My.Settings(kept(i))
+                Next
                 My.Settings.Reset()
                 For i As Integer = 0 To kept.Length - 1
                     My.Settings(kept(i)) = values(i)

@@ -768,7 +768,6 @@ Partial Class Dialog1
         'EmailListBox
         '
         Me.EmailListBox.FormattingEnabled = True
-        Me.EmailListBox.IntegralHeight = False
         Me.EmailListBox.Location = New System.Drawing.Point(81, 212)
         Me.EmailListBox.Name = "EmailListBox"
         Me.EmailListBox.Size = New System.Drawing.Size(320, 82)

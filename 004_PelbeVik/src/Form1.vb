@@ -153,7 +153,7 @@ Public Class Form1
                     ' Fill.
                     ContactsBindingSource.RemoveCurrent()
                     ContactsBindingSource.EndEdit()
-                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(path, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
+                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(path, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently) ' Mono's My.Computer.FileSystem.DeleteFile throws DirectoryNotFoundException for a file
                     ContactsTableAdapter.Update(Me.ContactsDataSet.Contacts)
                 End If
             End If

@@ -1,6 +1,6 @@
 ' Stand-in for the vendors' web sites. Serves HTTP on 127.0.0.1 at the port on its command line; the
 ' programs reach it through http_proxy, so a request line carries the absolute address
-' ("GET http://host/path HTTP/1.1"); a plain one ("GET /path" and a Host header) works too.
+' ("GET http://host/path HTTP/1.1").
 ' It answers with the file sites/<host>/<path> beside this program (a folder's index.html), and
 ' with 404 and an empty body for anything else.
 Module Program
@@ -25,14 +25,9 @@ Module Program
         Using client
             Dim stream = client.GetStream()
             Dim reader As New StreamReader(stream)
-            Dim target = reader.ReadLine().Split(" "c)(1)
-            Dim host = ""
-            Dim line = reader.ReadLine()
-            Do While line <> ""
-                If line.StartsWith("Host:", StringComparison.OrdinalIgnoreCase) Then host = line.Substring(5).Trim()
-                line = reader.ReadLine()
+            Dim address = New Uri(reader.ReadLine().Split(" "c)(1))
+            Do While reader.ReadLine() <> ""
             Loop
-            Dim address = If(target.StartsWith("/"), New Uri("http://" & host & target), New Uri(target))
             Dim file = Path.Combine(root, address.Host, Uri.UnescapeDataString(address.AbsolutePath).TrimStart("/"c))
             If Directory.Exists(file) Then file = Path.Combine(file, "index.html")
             Dim body = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), New Byte() {})
