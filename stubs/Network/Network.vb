@@ -1,7 +1,9 @@
 ' Stand-in for My.Computer.Network.DownloadFile, whose progress dialog (showUI True) fails under
 ' Mono's Visual Basic runtime. Compiled into the updater, whose My.Computer shadows Network with it:
-' it downloads with the same arguments and, with showUI, shows a small progress window whose Cancel
-' ends the download with OperationCanceledException, as the runtime does.
+' for the updater's one call (no user name, showUI and overwrite True) it downloads with a small
+' progress window whose Cancel ends the download with OperationCanceledException, as the runtime
+' does. Mono's Windows Forms drives all windows from one thread, so the window is shown on the
+' thread of the updater's main window, modal to it, while the caller's thread waits.
 Namespace My
 
     Partial Friend Class MyComputer
@@ -17,16 +19,14 @@ Namespace My
     Friend Class NetworkStandIn
 
         Public Sub DownloadFile(ByVal address As String, ByVal destinationFileName As String, ByVal userName As String, ByVal password As String, ByVal showUI As Boolean, ByVal connectionTimeout As Integer, ByVal overwrite As Boolean)
-            If overwrite = False AndAlso IO.File.Exists(destinationFileName) Then
-                Throw New IO.IOException("The file '" & destinationFileName & "' already exists.")
-            End If
-            Dim client As New Net.WebClient
-            If userName <> "" Then client.Credentials = New Net.NetworkCredential(userName, password)
-            If showUI = False Then
-                client.DownloadFile(address, destinationFileName)
-                Return
-            End If
+            Dim owner As Form = Application.OpenForms.OfType(Of Form1)().First()
+            Dim failure As Exception = Nothing
+            owner.Invoke(New MethodInvoker(Sub() failure = Download(owner, address, destinationFileName, connectionTimeout)))
+            If failure IsNot Nothing Then Throw failure
+        End Sub
 
+        Private Function Download(ByVal owner As Form, ByVal address As String, ByVal destinationFileName As String, ByVal connectionTimeout As Integer) As Exception
+            Dim client As New Net.WebClient
             Dim window As New Form With {.Text = "Downloading " & address, .ClientSize = New Size(360, 80),
                                          .FormBorderStyle = FormBorderStyle.FixedDialog, .ControlBox = False,
                                          .StartPosition = FormStartPosition.CenterScreen}
@@ -55,10 +55,10 @@ Namespace My
                                          timeout.Start()
                                          client.DownloadFileAsync(New Uri(address), destinationFileName)
                                      End Sub
-            window.ShowDialog()
+            window.ShowDialog(owner)
             window.Dispose()
-            If failure IsNot Nothing Then Throw failure
-        End Sub
+            Return failure
+        End Function
 
     End Class
 
