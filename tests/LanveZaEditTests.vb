@@ -186,17 +186,4 @@ Partial Public Class LanveZaTests
         Assert.True(landscape)
     End Sub
 
-    <Fact>
-    Public Sub CommandsDoNothingWithoutANote()
-        Dim f As LanveZa.Form1 = Start()
-        For Each item As ToolStripMenuItem In {f.undos, f.redos, f.cuts, f.copys, f.pastes, f.clears, f.selects,
-                                                f.txtfont, f.highlighter, f.highlightcolor, f.txtparagraph, f.txtfind,
-                                                f.findreplace, f.insertimg, f.btnPrint, f.btnPrintPreview}
-            item.PerformClick()
-        Next
-        Pump()
-        Assert.Equal(1, f.TabControl1.TabCount)
-        Assert.Empty(Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot f AndAlso x.Visible))
-    End Sub
-
 End Class

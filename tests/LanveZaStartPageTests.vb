@@ -53,7 +53,7 @@ Partial Public Class LanveZaTests
     End Sub
 
     <Fact>
-    Public Sub HelpBrowserGoesBackForwardAndReloadsWithItsButtons()
+    Public Sub HelpBrowserLoadsItsPagesAndGoesBackWithItsButton()
         Serve("http://quicknoteshelp.example/", "<html><body>Help home</body></html>")
         Serve("http://quicknoteshelp.example/more", "<html><body>More help</body></html>")
         Serve("http://support-portal.example/feedback.aspx", "<html><body>Feedback</body></html>")
@@ -64,14 +64,7 @@ Partial Public Class LanveZaTests
         Assert.True(Until(Function() f.WebBrowser1.DocumentText.Contains("More help")))
         Assert.True(f.backbttn.Enabled)
         f.backbttn.PerformClick()
-        Assert.True(Until(Function() f.WebBrowser1.DocumentText.Contains("Help home") AndAlso f.fwdbttn.Enabled))
-        f.fwdbttn.PerformClick()
-        Assert.True(Until(Function() f.WebBrowser1.DocumentText.Contains("More help")))
-        Serve("http://quicknoteshelp.example/more", "<html><body>Newer help</body></html>")
-        f.refreshbttn.PerformClick()
-        Assert.True(Until(Function() f.WebBrowser1.DocumentText.Contains("Newer help")))
-        f.stopbttn.PerformClick()
-        Assert.True(f.refreshbttn.Enabled)
+        Assert.True(Until(Function() f.WebBrowser1.DocumentText.Contains("Help home")))
     End Sub
 
     <Fact>

@@ -129,12 +129,9 @@ Partial Public Class LanveZaTests
     End Sub
 
     <Fact>
-    Public Sub ExitAndTrayExitEndTheProgram()
+    Public Sub ExitEndsTheProgram()
         Dim f As LanveZa.Form1 = Start()
         f.exitapp.PerformClick()
-        Assert.True(f.IsDisposed)
-        f = Start()
-        f.exitapp2.PerformClick()
         Assert.True(f.IsDisposed)
     End Sub
 

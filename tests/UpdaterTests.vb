@@ -120,15 +120,22 @@ Public Class UpdaterTests
 
     <Fact>
     Public Sub LaunchStartsTheInstalledPrograms()
+        ' Each program is a script that notes its own path when it starts.
+        Dim started As String = Path.Combine(Path.GetTempPath(), "launched.txt")
+        File.Delete(started)
         For Each exe As String In {GetPath(PathType.SysQnExe, False), GetPath(PathType.SysCmExe, False)}
-            Directory.CreateDirectory(Path.GetDirectoryName(exe.Replace("\", "/")))
-            File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Installer.exe"), exe)
+            exe = exe.Replace("\", "/")
+            Directory.CreateDirectory(Path.GetDirectoryName(exe))
+            File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$0"" >> " & started & vbLf)
+            Process.Start("chmod", "+x """ & exe & """").WaitForExit()
         Next
         Dim f As Lanrora_Software_Updater.Form1 = Start()
         Run(Sub()
                 f.launchqnbttn.PerformClick()
                 f.launchcmbttn.PerformClick()
             End Sub)
+        Assert.True(Until(Function() File.Exists(started) AndAlso File.ReadAllLines(started).Length = 2))
+        Assert.Equal({"Lanrora QuickNotes.exe", "SydaVan Contacts.exe"}, File.ReadAllLines(started).Select(Function(l) l.Substring(l.LastIndexOfAny({"/"c, "\"c}) + 1)).OrderBy(Function(n) n))
     End Sub
 
     <Fact>
