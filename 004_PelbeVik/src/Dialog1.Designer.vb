@@ -768,6 +768,7 @@ Partial Class Dialog1
         'EmailListBox
         '
         Me.EmailListBox.FormattingEnabled = True
+        Me.EmailListBox.IntegralHeight = False ' Mono's taller items would round the 56 and 82 that Dialog1 reads back from Height
         Me.EmailListBox.Location = New System.Drawing.Point(81, 212)
         Me.EmailListBox.Name = "EmailListBox"
         Me.EmailListBox.Size = New System.Drawing.Size(320, 82)
