@@ -34,6 +34,7 @@ Public Module Ui
                                                                                    r.Item2.Invoke(found)
                                                                                Catch ex As Exception
                                                                                    unexpected.Add(r.Item1 & ": " & ex.Message)
+                                                                                   found.DialogResult = DialogResult.Cancel ' ends a dialog that Close leaves open while a box fails validation
                                                                                    found.Close()
                                                                                End Try
                                                                            End Sub))
@@ -86,8 +87,20 @@ Public Module Ui
 
     ''' <summary>Clicks the button with this text (a message box's Yes, No or OK).</summary>
     Public Function Click(ByVal text As String) As Action(Of Form)
-        Return Sub(f) Find(Of Button)(f, text).PerformClick()
+        Return Sub(f) Click(Find(Of Button)(f, text), 0)
     End Function
+
+    ''' <summary>
+    ''' Clicks as the user does: after ms for the form's own timers (none in a message box, which Run's
+    ''' timer would take for an unexpected one while it is open), the button takes the focus, so the text
+    ''' box left behind writes its value to its bound row, then clicks. When the text box keeps the focus,
+    ''' nothing is clicked and the test fails.
+    ''' </summary>
+    Public Sub Click(ByVal b As Button, Optional ByVal ms As Integer = 30)
+        If ms > 0 Then Pump(ms)
+        Assert.True(b.Focus(), b.Text & ": the focus stays where it was")
+        b.PerformClick()
+    End Sub
 
     ''' <summary>Clicks a link label's first link.</summary>
     Public Sub ClickLink(ByVal label As LinkLabel)
