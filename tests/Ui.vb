@@ -87,17 +87,16 @@ Public Module Ui
 
     ''' <summary>Clicks the button with this text (a message box's Yes, No or OK).</summary>
     Public Function Click(ByVal text As String) As Action(Of Form)
-        Return Sub(f) Click(Find(Of Button)(f, text), 0)
+        Return Sub(f) Find(Of Button)(f, text).PerformClick()
     End Function
 
     ''' <summary>
-    ''' Clicks as the user does: after ms for the form's own timers (none in a message box, which Run's
-    ''' timer would take for an unexpected one while it is open), the button takes the focus, so the text
+    ''' Clicks as the user does: after a moment for the form's own timers, the button takes the focus, so the text
     ''' box left behind writes its value to its bound row, then clicks. When the text box keeps the focus,
     ''' nothing is clicked and the test fails.
     ''' </summary>
-    Public Sub Click(ByVal b As Button, Optional ByVal ms As Integer = 30)
-        If ms > 0 Then Pump(ms)
+    Public Sub Click(ByVal b As Button)
+        Pump(30)
         Assert.True(b.Focus(), b.Text & ": the focus stays where it was")
         b.PerformClick()
     End Sub
