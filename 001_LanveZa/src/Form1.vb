@@ -203,6 +203,10 @@ Partial Public Class Form1
         Me.Close()
     End Sub
 
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Me.NotifyIcon1.Dispose() ' Mono leaves the tray icon to its finalizer, which fails once the X connection has closed
+    End Sub
+
     Private Sub renametab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles renametab.Click
         Try
             If ActiveNote() Is Nothing Then Exit Sub

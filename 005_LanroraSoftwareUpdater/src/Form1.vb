@@ -10,6 +10,7 @@ Public Class Form1
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+        Me.NotifyIcon1.Dispose() ' Mono leaves the tray icon to its finalizer, which fails once the X connection has closed
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
