@@ -17,6 +17,7 @@ Public Class Form1
             If Not System.IO.Directory.Exists(PathGen.Generator.GetPath(PathGen.Generator.PathType.SysSuDir, False)) = True Then
                 MessageBox.Show("Program files not found. Re-install the application.", "Files Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 System.Windows.Forms.Application.Exit()
+                Exit Sub
             End If
             If System.IO.File.Exists(updatepath) Then
                 System.IO.File.Delete(updatepath)
