@@ -112,6 +112,11 @@ Public Class PelbeVikTests
         Run(Sub() Forms.Form1.Show(), Reply("Dialog3", Click("Close")))
     End Sub
 
+    ' A file or folder that cannot be changed, deleted or renamed, as when another program holds it.
+    Private Shared Sub Locked(ByVal path As String, ByVal value As Boolean)
+        Process.Start("chattr", If(value, "+i """, "-i """) & path & """").WaitForExit()
+    End Sub
+
 #End Region
 
     <Fact>
@@ -217,6 +222,62 @@ Public Class PelbeVikTests
         Run(Sub() Click(Forms.Form1.groupsbttn), Reply("Contact Groups", groups), Reply("Group Exists", Click("OK")))
 
         Assert.Equal("Work,Zed", Column(Forms.Form1.ContactsDataSet.Groups, "GroupName"))
+    End Sub
+
+    <Fact>
+    Public Sub SavingARenameWithTheSameNameOrOnlyItsCaseChangedEndsTheRename()
+        Seed("Family")
+        Seed("Work")
+        ShowForm1()
+        Dim editable As New List(Of Boolean)
+        Dim groups As Action(Of Form) = Sub(f)
+                                            Dim d As PelbeVik.Dialog2 = DirectCast(f, PelbeVik.Dialog2)
+                                            For Each name As String In {"Work", "WORK"}
+                                                d.GroupNameListBox.SelectedIndex = d.GroupNameListBox.FindStringExact("Work")
+                                                Click(d.editgroupbttn)
+                                                Type(d.GroupNameTextBox, name)
+                                                Click(d.savebttn)
+                                                Pump(30)
+                                                editable.Add(d.editgroupbttn.Enabled)
+                                            Next
+                                            Click(d.closebttn)
+                                        End Sub
+        Run(Sub() Click(Forms.Form1.groupsbttn), Reply("Contact Groups", groups))
+
+        Assert.Equal({True, True}, editable)
+        Assert.True(Directory.Exists(Folder & "/Work"))
+    End Sub
+
+    <Fact>
+    Public Sub AGroupWhoseFolderCannotBeRemovedKeepsItsRowAndCanStillBeRenamed()
+        Seed("Family", "jane")
+        Seed("Work")
+        Locked(ContactFile("Family", "jane"), True)
+        Try
+            ShowForm1()
+            Dim groups As Action(Of Form) = Sub(f)
+                                                Dim d As PelbeVik.Dialog2 = DirectCast(f, PelbeVik.Dialog2)
+                                                d.GroupNameListBox.SelectedIndex = d.GroupNameListBox.FindStringExact("Family")
+                                                Click(d.removegroupbttn)
+                                                Click(d.removegroupbttn)
+                                                Click(d.editgroupbttn)
+                                                Type(d.GroupNameTextBox, "Kin")
+                                                Click(d.savebttn)
+                                                Click(d.newgroupbttn)
+                                                Type(d.GroupNameTextBox, "Friends")
+                                                Click(d.savebttn)
+                                                Click(d.closebttn)
+                                            End Sub
+            Run(Sub() Click(Forms.Form1.groupsbttn), Reply("Contact Groups", groups), Reply("Confirm Action", Click("Yes")), Reply("Error", Click("OK")),
+                Reply("Confirm Action", Click("Yes")), Reply("Error", Click("OK")))
+        Finally
+            Locked(ContactFile("Family", "jane"), False)
+            Locked(ContactFile("Kin", "jane"), False)
+        End Try
+
+        Assert.Equal("Friends,Kin,Work", Column(Forms.Form1.ContactsDataSet.Groups, "GroupName"))
+        Assert.Equal(1, Count(" WHERE CreatedUnder = @p0", "Kin"))
+        Assert.True(File.Exists(ContactFile("Kin", "jane")))
     End Sub
 
     <Fact>
@@ -382,6 +443,52 @@ Public Class PelbeVikTests
 
         Assert.Equal(1, Count(" WHERE CreatedUnder = @p0", "Work"))
         Assert.True(File.Exists(ContactFile("Work", "jane")))
+    End Sub
+
+    <Fact>
+    Public Sub MovingAContactKeepsItsFileWhenTheNewGroupFolderRefusesIt()
+        Seed("Family", "jane")
+        Seed("Work")
+        Locked(Folder & "/Work", True)
+        Try
+            ShowForm1()
+            SelectContact("jane")
+            Dim contact As Action(Of Form) = Sub(f)
+                                                 Dim d As PelbeVik.Dialog1 = DirectCast(f, PelbeVik.Dialog1)
+                                                 Type(d.CreatedUnderTxtBox, "Work")
+                                                 Click(d.savecontactbttn)
+                                                 Click(d.Cancel_Button)
+                                             End Sub
+            Run(Sub() Click(Forms.Form1.opencontactbttn), Reply("Dialog1", contact), Reply("MessageBoxForm", Click("OK")))
+        Finally
+            Locked(Folder & "/Work", False)
+        End Try
+
+        Assert.Equal("JANE", ReadContact("Family", "jane").Details("NickNameTextBox"))
+        Assert.Equal(1, Count(" WHERE CreatedUnder = @p0 AND SavedAs = @p1", "Family", "jane"))
+    End Sub
+
+    <Fact>
+    Public Sub OpenContactRefusesAFileThatHoldsOtherThanAContactAndOpensTheNextOne()
+        Seed("Family", "jane")
+        Seed("Family", "bob")
+        Dim c As Contact.Contact = ReadContact("Family", "jane")
+        c.Details.Add(New Uri("http://www.example.org/"), "Website")
+        Using f As New FileStream(ContactFile("Family", "jane"), FileMode.Create)
+            Call New BinaryFormatter().Serialize(f, c)
+        End Using
+        ShowForm1()
+        SelectContact("jane")
+        Run(Sub() Click(Forms.Form1.opencontactbttn), Reply("Invalid Operation", Click("OK")))
+        Assert.StartsWith("Failed to load contact.", Said(0))
+
+        Dim nick As String = Nothing
+        SelectContact("bob")
+        Run(Sub() Click(Forms.Form1.opencontactbttn), Reply("Dialog1", Sub(f)
+                                                                           nick = DirectCast(f, PelbeVik.Dialog1).NickNameTextBox.Text
+                                                                           Click(DirectCast(f, PelbeVik.Dialog1).Cancel_Button)
+                                                                       End Sub))
+        Assert.Equal("BOB", nick)
     End Sub
 
     <Fact>

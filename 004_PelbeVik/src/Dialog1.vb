@@ -64,11 +64,11 @@ Public Class Dialog1
         Try
 
             If addnew = False AndAlso String.IsNullOrEmpty(OpenedContactPath.Trim) = False AndAlso File.Exists(OpenedContactPath) = True Then
-                Dim bf As New BinaryFormatter
-                Dim f As New FileStream(OpenedContactPath, filemode.Open)
+                Dim bf As New BinaryFormatter With {.Binder = New ContactBinder}
+                Using f As New FileStream(OpenedContactPath, filemode.Open)
 
-                CurrentContact = bf.Deserialize(f)
-                f.Close()
+                    CurrentContact = bf.Deserialize(f)
+                End Using
 
                 CurrentContact.Name = Me.ContactsDataSet.Contacts.Rows(Me.ContactsBindingSource.Position).Item("SavedAs")
                 CurrentContact.Group = Me.ContactsDataSet.Contacts.Rows(Me.ContactsBindingSource.Position).Item("CreatedUnder")
@@ -120,7 +120,7 @@ Public Class Dialog1
         Catch ex As Exception
             If MessageBox.Show("Failed to load contact." & vbNewLine & ex.Message, "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error) = Windows.Forms.DialogResult.OK Then
                 Me.DialogResult = Windows.Forms.DialogResult.Cancel
-                Me.Dispose()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose)) ' Mono's ShowDialog fails on a form disposed during its Load and leaves the main window disabled
             End If
         End Try
     End Sub
@@ -172,17 +172,25 @@ Public Class Dialog1
             Next
 
             Dim bf As New BinaryFormatter
-            Dim fs As New FileStream(tempdata, filemode.Create)
-            bf.Serialize(fs, Me.CurrentContact)
-            fs.Close()
+            Using fs As New FileStream(tempdata, filemode.Create)
+                bf.Serialize(fs, Me.CurrentContact)
+            End Using
 
 
             Me.ContactsTableAdapter.Update(Me.ContactsDataSet.Contacts)
 
 
             If Renamed = True Then
+                Try
+                    My.Computer.FileSystem.MoveFile(tempdata, originaldata, True)
+                Catch
+                    ' The file stays where it was, so the row takes its old name and group again.
+                    Me.ContactsDataSet.Contacts.Rows(Me.ContactsBindingSource.Position).Item("SavedAs") = Me.CurrentContact.Name
+                    Me.ContactsDataSet.Contacts.Rows(Me.ContactsBindingSource.Position).Item("CreatedUnder") = Me.CurrentContact.Group
+                    Me.ContactsTableAdapter.Update(Me.ContactsDataSet.Contacts)
+                    Throw
+                End Try
                 My.Computer.FileSystem.DeleteFile(OpenedContactPath)
-                My.Computer.FileSystem.MoveFile(tempdata, originaldata, True)
 
 
             ElseIf Renamed = False Then
@@ -628,6 +636,8 @@ Public Class Dialog1
                     Dim gr As Graphics = Graphics.FromImage(resimg)
                     gr.DrawImage(orgimg, 0, 0, resimg.Width, resimg.Height)
                     gr.Save()
+                    gr.Dispose()
+                    orgimg.Dispose()
                     Me.ContactPicture.Image = resimg
 
                 Else
@@ -649,6 +659,8 @@ Public Class Dialog1
             Dim gr As Graphics = Graphics.FromImage(resimg)
             gr.DrawImage(orgimg, 0, 0, resimg.Width, resimg.Height)
             gr.Save()
+            gr.Dispose()
+            orgimg.Dispose()
             Me.ContactPicture.Image = resimg
 
         Catch ex As Exception
@@ -714,4 +726,22 @@ Public Class Dialog1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.ContactsBindingSource.EndEdit()
     End Sub
+
+    ''' <summary>
+    ''' Lets a contact file bring back only the types that a saved contact holds; any other type in
+    ''' the file stops the load before an object of it is made.
+    ''' </summary>
+    Private Class ContactBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Select Case typeName
+                Case "Contact.Contact", "Microsoft.VisualBasic.Collection", "System.Collections.Specialized.StringCollection", "System.Collections.ArrayList", "System.Version", "System.Drawing.Bitmap"
+                    Return Nothing ' the formatter's own binding
+            End Select
+            ' The culture that a Collection written under the .NET Framework keeps for its keys.
+            If typeName.StartsWith("System.Globalization.") Then Return Nothing
+            Throw New System.Runtime.Serialization.SerializationException("A contact file cannot hold " & typeName & ".")
+        End Function
+    End Class
 End Class

@@ -82,19 +82,19 @@ Public Class Dialog2
                 savebttn.Enabled = False
                 Me.addinggroup = False
                 Exit Sub
-            ElseIf IO.Directory.Exists(path) = False And renaming = True And addinggroup = False Then
+            ElseIf (IO.Directory.Exists(path) = False Or String.Compare(GroupNameTextBox.Text.Trim, beforerename, True) = 0) And renaming = True And addinggroup = False Then
                 Dim str As String = GroupNameTextBox.Text.Trim
 
-                ' If the name is unchanged, there is nothing to rename, so just leave rename mode.
-                If str = beforerename Then
+                ' If the name is unchanged, letter case aside (as for the folder), there is nothing
+                ' to rename, so the row keeps its name and rename mode ends.
+                If String.Compare(str, beforerename, True) = 0 Then
+                    GroupsBindingSource.CancelEdit()
                     savebttn.Enabled = False
                     renaming = False
                     Exit Sub
                 End If
 
                 If str <> beforerename Then
-                    GroupsBindingSource.EndEdit()
-
                     Try
                         ' RenameDirectory takes only the new folder name, not a full path.
                         My.Computer.FileSystem.RenameDirectory(beforerenamepathh, GroupNameTextBox.Text.Trim)
@@ -108,10 +108,16 @@ Public Class Dialog2
                             Exit Sub
                         End If
                     End Try
+                    GroupsBindingSource.EndEdit()
 
                     ' The row is saved after the folder is renamed. If this Update throws, the
-                    ' catches delete the new folder only when it holds no contacts.
-                    Me.GroupsTableAdapter.Update(ContactsDataSet.Groups)
+                    ' folder takes its old name again.
+                    Try
+                        Me.GroupsTableAdapter.Update(ContactsDataSet.Groups)
+                    Catch
+                        My.Computer.FileSystem.RenameDirectory(path, beforerename)
+                        Throw
+                    End Try
                     savebttn.Enabled = False
                     Me.renaming = False
                     Exit Sub
@@ -205,22 +211,17 @@ Public Class Dialog2
                     ElseIf Dialog1Visible Then : Exit Sub : End If
                 End If
 
-                ' The path is built before RemoveCurrent, because after removal the bound text box
-                ' shows the next row's name.
-                Dim pathF As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & GroupNameTextBox.Text.Trim
+                ' The path is built from the selected group before RemoveCurrent, because after
+                ' removal the list shows the next row, and a failure may have cleared the text box.
+                Dim pathF As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & GroupNameListBox.Text.Trim
 
                 If MessageBox.Show("Deleting this group will delete all contacts under this group. Do you want to proceed?", "Confirm Action", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
-
-                    ' The row is removed from the binding first but is only written to the
-                    ' database after the folder is gone.
-                    GroupsBindingSource.RemoveCurrent()
-                    GroupsBindingSource.EndEdit()
 
                     Try
                         My.Computer.FileSystem.DeleteDirectory(pathF, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     Catch ex As Exception
-                        ' Exiting here skips Update, so the database row is not deleted when the
-                        ' folder could not be.
+                        ' Exiting here skips RemoveCurrent and Update, so the row stays when the
+                        ' folder could not be deleted.
                         If MessageBox.Show("Cannot delete this group." & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) = Windows.Forms.DialogResult.OK Then
                             Me.GroupNameTextBox.ResetText()
                             Me.GroupNameTextBox.Focus()
@@ -228,6 +229,9 @@ Public Class Dialog2
                         End If
                     End Try
 
+                    ' The row is removed only once the folder is gone.
+                    GroupsBindingSource.RemoveCurrent()
+                    GroupsBindingSource.EndEdit()
                     GroupsTableAdapter.Update(Me.ContactsDataSet.Groups)
 
                 End If
@@ -356,9 +360,9 @@ Public Class Dialog2
 
     Private Sub editgroupbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editgroupbttn.Click
         Try
-            ' Keep the trimmed pre-edit name so Save can locate the old folder and Cancel can
-            ' restore the text.
-            beforerename = GroupNameTextBox.Text.Trim
+            ' Keep the selected group's trimmed name so Save can locate the old folder and Cancel
+            ' can restore the text, even when a failure has cleared the text box.
+            beforerename = GroupNameListBox.Text.Trim
             renaming = True
             GroupsBindingSource.Current.BeginEdit() ' Mono's CurrencyManager begins an edit only on the first row.
             GroupNameTextBox.Focus()

@@ -38,7 +38,8 @@ Public Class Form1
                     My.Settings.f1height = Me.Height
                 Case FormWindowState.Maximized
                     My.Settings.f1winstate = FormWindowState.Maximized
-                ' A minimized window ends up here, and nothing is saved.
+                ' A minimized window saves nothing, so the last saved state is kept.
+                Case FormWindowState.Minimized
                 Case Else
                     MessageBox.Show("Failed to save user preferences.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Select
