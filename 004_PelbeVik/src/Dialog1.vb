@@ -13,9 +13,9 @@ Public Class Dialog1
 
     Sub initialization()
         Try
-            Dim twd As TabPage
-            For Each twd In TabControl1.TabPages
-                twd.Show()
+            Dim page As TabPage
+            For Each page In TabControl1.TabPages
+                page.Show()
             Next
 
 
@@ -82,24 +82,24 @@ Public Class Dialog1
                     End If
 
 
-                    Dim p1 As Control
-                    For Each p1 In TabPage2.Controls
-                        If CurrentContact.Details.Contains(p1.Name) AndAlso p1.Name.Contains("TextBox") Then
-                            p1.Text = CurrentContact.Details.Item(p1.Name)
+                    Dim c1 As Control
+                    For Each c1 In TabPage2.Controls
+                        If CurrentContact.Details.Contains(c1.Name) AndAlso c1.Name.Contains("TextBox") Then
+                            c1.Text = CurrentContact.Details.Item(c1.Name)
                         End If
                     Next
 
-                    Dim p2 As Control
-                    For Each p2 In TabPage3.Controls
-                        If CurrentContact.Details.Contains(p2.Name) AndAlso p2.Name.Contains("TextBox") Then
-                            p2.Text = CurrentContact.Details.Item(p2.Name)
+                    Dim c2 As Control
+                    For Each c2 In TabPage3.Controls
+                        If CurrentContact.Details.Contains(c2.Name) AndAlso c2.Name.Contains("TextBox") Then
+                            c2.Text = CurrentContact.Details.Item(c2.Name)
                         End If
                     Next
 
-                    Dim p3 As Control
-                    For Each p3 In TabPage4.Controls
-                        If CurrentContact.Details.Contains(p3.Name) AndAlso p3.Name.Contains("TextBox") Then
-                            p3.Text = CurrentContact.Details.Item(p3.Name)
+                    Dim c3 As Control
+                    For Each c3 In TabPage4.Controls
+                        If CurrentContact.Details.Contains(c3.Name) AndAlso c3.Name.Contains("TextBox") Then
+                            c3.Text = CurrentContact.Details.Item(c3.Name)
                         End If
                     Next
                 End If
@@ -127,7 +127,7 @@ Public Class Dialog1
 
 
     Private Function createcontactdetails(ByVal Renamed As Boolean) As Boolean
-        Dim originaldata As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
+        Dim contactpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
         Dim tempdata As String = Form1.tempdir & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
@@ -182,7 +182,7 @@ Public Class Dialog1
 
             If Renamed = True Then
                 Try
-                    My.Computer.FileSystem.MoveFile(tempdata, originaldata, True)
+                    My.Computer.FileSystem.MoveFile(tempdata, contactpath, True)
                 Catch
                     ' The file stays where it was, so the row takes its old name and group again.
                     Me.ContactsDataSet.Contacts.Rows(Me.ContactsBindingSource.Position).Item("SavedAs") = Me.CurrentContact.Name
@@ -194,7 +194,7 @@ Public Class Dialog1
 
 
             ElseIf Renamed = False Then
-                My.Computer.FileSystem.MoveFile(tempdata, originaldata, True)
+                My.Computer.FileSystem.MoveFile(tempdata, contactpath, True)
 
             Else
                 MessageBox.Show("Invalid Operation.", "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -273,9 +273,9 @@ Public Class Dialog1
 
     Private Sub SaveContactAsTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SaveContactAsTxtBox.KeyUp
         Try
-            Dim doubqoutes As Char = Chr(34)
-            If SaveContactAsTxtBox.Text.Contains("\") = False AndAlso SaveContactAsTxtBox.Text.Contains("/") = False AndAlso SaveContactAsTxtBox.Text.Contains(":") = False AndAlso SaveContactAsTxtBox.Text.Contains("*") = False AndAlso SaveContactAsTxtBox.Text.Contains("?") = False AndAlso SaveContactAsTxtBox.Text.Contains(">") = False AndAlso SaveContactAsTxtBox.Text.Contains("<") = False AndAlso SaveContactAsTxtBox.Text.Contains("|") = False AndAlso SaveContactAsTxtBox.Text.Contains(doubqoutes) = False Then
-            Else : MessageBox.Show("This field cannot contain the following characters" & vbNewLine & "\ / : * ? " & doubqoutes & "< > |", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Dim dblquotesign As Char = Chr(34)
+            If SaveContactAsTxtBox.Text.Contains("\") = False AndAlso SaveContactAsTxtBox.Text.Contains("/") = False AndAlso SaveContactAsTxtBox.Text.Contains(":") = False AndAlso SaveContactAsTxtBox.Text.Contains("*") = False AndAlso SaveContactAsTxtBox.Text.Contains("?") = False AndAlso SaveContactAsTxtBox.Text.Contains(">") = False AndAlso SaveContactAsTxtBox.Text.Contains("<") = False AndAlso SaveContactAsTxtBox.Text.Contains("|") = False AndAlso SaveContactAsTxtBox.Text.Contains(dblquotesign) = False Then
+            Else : MessageBox.Show("This field cannot contain the following characters" & vbNewLine & "\ / : * ? " & dblquotesign & "< > |", "Invalid Entry", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Me.SaveContactAsTxtBox.ResetText()
 
             End If
@@ -352,7 +352,6 @@ Public Class Dialog1
 
 
     Private Sub savecontactbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savecontactbttn.Click
-        Dim savebool As Boolean = True
         Try
             Select Case Me.addnew
                 Case True
@@ -385,10 +384,10 @@ Public Class Dialog1
 
 
                     If String.IsNullOrEmpty(Me.CreatedUnderTxtBox.Text.Trim) = False AndAlso String.IsNullOrEmpty(Me.SaveContactAsTxtBox.Text.Trim) = False Then
-                        Dim groupcheck As Integer = String.Compare(Me.SaveContactAsTxtBox.Text.Trim, Me.CurrentContact.Name.Trim, ignoreCase:=False)
-                        Dim namecheck As Integer = String.Compare(Me.CreatedUnderTxtBox.Text.Trim, Me.CurrentContact.Group.Trim, ignoreCase:=False)
+                        Dim namecheck As Integer = String.Compare(Me.SaveContactAsTxtBox.Text.Trim, Me.CurrentContact.Name.Trim, ignoreCase:=False)
+                        Dim groupcheck As Integer = String.Compare(Me.CreatedUnderTxtBox.Text.Trim, Me.CurrentContact.Group.Trim, ignoreCase:=False)
 
-                        If groupcheck = 0 AndAlso namecheck = 0 Then
+                        If namecheck = 0 AndAlso groupcheck = 0 Then
                             'Here we are editing the old contact after writting some changes. We are nor changing the name of the Save as field and neither are we creating the contact under a different group
                             Dim success As Boolean = Me.createcontactdetails(False)
                             If success = True Then
@@ -396,7 +395,7 @@ Public Class Dialog1
                                 Me.Dispose()
                             End If
 
-                        ElseIf groupcheck = 0 AndAlso (namecheck <> 0 OrElse namecheck = 1) Then
+                        ElseIf namecheck = 0 AndAlso (groupcheck <> 0 OrElse groupcheck = 1) Then
                             'Here we are creating the contact under a different group with the same name as origional.
                             Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.CurrentContact.Name.Trim & ".icontact"
 
@@ -416,7 +415,7 @@ Public Class Dialog1
                                     MessageBox.Show("Invalid Operation", "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End Select
 
-                        ElseIf (groupcheck = 1 OrElse groupcheck <> 0) AndAlso namecheck = 0 Then
+                        ElseIf (namecheck = 1 OrElse namecheck <> 0) AndAlso groupcheck = 0 Then
                             'Here we are changing the name of the contact but the group name remains the same
                             Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"
 
@@ -436,7 +435,7 @@ Public Class Dialog1
                                     MessageBox.Show("Invalid Operation", "Invalid Operation", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End Select
 
-                        ElseIf (groupcheck = 1 OrElse groupcheck <> 0) AndAlso (namecheck <> 0 OrElse namecheck = 1) Then
+                        ElseIf (namecheck = 1 OrElse namecheck <> 0) AndAlso (groupcheck <> 0 OrElse groupcheck = 1) Then
                             'Here we are changing the name and group under which the contact should be created
 
                             Dim newpath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & Me.CreatedUnderTxtBox.Text.Trim & "\" & Me.SaveContactAsTxtBox.Text.Trim & ".icontact"

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 ''' <summary>
 ''' Dialog for adding, renaming and removing contact groups. Each group is a Groups row plus a
-''' folder of the same name under the Groups path.
+''' folder of the same name in the contacts folder.
 ''' </summary>
 Public Class Dialog2
     ''' <summary>
@@ -46,10 +46,10 @@ Public Class Dialog2
     End Sub
 
     Private Sub savebttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savebttn.Click
-        ' Both paths use the Groups root. The first uses the trimmed new name, the second the name
-        ' saved when renaming started.
+        ' Both paths are in the contacts folder. The first uses the trimmed new name, the second the
+        ' name saved when renaming started.
         Dim path As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & GroupNameTextBox.Text.Trim
-        Dim beforerenamepathh As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & beforerename
+        Dim beforerenamepath As String = PathGen.Generator.GetPath(PathGen.Generator.PathType.DocCmContactsDir, True) & "\" & beforerename
 
 
         Try
@@ -97,7 +97,7 @@ Public Class Dialog2
                 If str <> beforerename Then
                     Try
                         ' RenameDirectory takes only the new folder name, not a full path.
-                        My.Computer.FileSystem.RenameDirectory(beforerenamepathh, GroupNameTextBox.Text.Trim)
+                        My.Computer.FileSystem.RenameDirectory(beforerenamepath, GroupNameTextBox.Text.Trim)
                     Catch ex As Exception
                         If MessageBox.Show("Cannot rename this group." & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error) = Windows.Forms.DialogResult.OK Then
                             If IO.Directory.Exists(path) Then
@@ -305,11 +305,9 @@ Public Class Dialog2
     ''' flags. Handlers only change the flags, and this tick applies them.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Assigning 1 to a Boolean gives True, so Case d matches True and Case 0 matches False.
-        Dim d As Boolean = 1
         Try
             Select Case Dialog1Visible
-                Case 0
+                Case False
                     If Panel1.Enabled = False Then Panel1.Enabled = True
 
                     If addinggroup = True Or renaming = True Then
@@ -343,7 +341,7 @@ Public Class Dialog2
 
                 ' When opened from the contact editor, the add, rename and remove buttons are
                 ' disabled and only Close is usable.
-                Case d
+                Case True
                     Panel1.Enabled = False
                     GroupNameTextBox.Visible = False
                 Case Else

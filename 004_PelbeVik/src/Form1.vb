@@ -96,10 +96,9 @@ Public Class Form1
 
     Private Sub newcontactbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newcontactbttn.Click
         Try
-            ' This counts groups, not contacts. With no groups, a contact cannot be added until
-            ' one is created.
-            Dim contactRows As Integer = GroupsBindingSource.Count
-            If (contactRows = 0) Then
+            ' With no groups, a contact cannot be added until one is created.
+            Dim groupRows As Integer = GroupsBindingSource.Count
+            If (groupRows = 0) Then
                 If (MessageBox.Show("You must first create a group before adding contacts. Would you like to create one now?", "No Group Created", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes) Then
                     If (Dialog2.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
                         ' Both tables are cleared and refilled so that rows added or changed in
@@ -109,7 +108,7 @@ Public Class Form1
                         Me.ContactsTableAdapter.Fill(Me.ContactsDataSet.Contacts)
                     End If
                 End If
-            ElseIf (contactRows > 0) Then
+            ElseIf (groupRows > 0) Then
                 ' The flag is set before ShowDialog so that Dialog1 can read it when it opens.
                 Dialog1.addnew = True
                 If (Dialog1.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
@@ -126,7 +125,6 @@ Public Class Form1
     End Sub
 
     Private Sub removecontactbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles removecontactbttn.Click
-        Dim r As Boolean = True
         Try
             If (MessageBox.Show("Are you sure you want to delete this contact? This operation cannot be reversed", "Confirm Action", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes) Then
 
@@ -147,7 +145,7 @@ Public Class Form1
                         ContactsBindingSource.EndEdit()
                         ContactsTableAdapter.Update(Me.ContactsDataSet.Contacts)
                     End If
-                ElseIf (exists = r) Then
+                ElseIf (exists = True) Then
                     ' The path was taken above, before RemoveCurrent, because CreateContactPath
                     ' reads the current row, which changes once the row is removed. If DeleteFile
                     ' throws, the Catch skips Update, so the database keeps the row until the next
