@@ -70,7 +70,7 @@ Public Class Form1
         End Try
     End Sub
 
-    Private Sub ListView1and2_ColumnWidthChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs) _
+    Private Sub listview_ColumnWidthChanging(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnWidthChangingEventArgs) _
 Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
 
         Try
@@ -108,13 +108,13 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
 
     Private Sub launchqnbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles launchqnbttn.Click
         Try
-            Dim isExists() As Process
-            isExists = Process.GetProcessesByName("Lanrora QuickNotes")
+            Dim running() As Process
+            running = Process.GetProcessesByName("Lanrora QuickNotes")
 
-            If isExists.GetLength(0) = 0 Then
+            If running.GetLength(0) = 0 Then
 
                 Process.Start(PathGen.Generator.GetPath(PathGen.Generator.PathType.SysQnExe, False))
-            ElseIf isExists.GetLength(0) > 0 Then
+            ElseIf running.GetLength(0) > 0 Then
 
                 MessageBox.Show("Lanrora QuickNotes is already running.", "Application Running", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
@@ -154,13 +154,13 @@ Handles qnlistview.ColumnWidthChanging, cmlistview.ColumnWidthChanging
     Private Sub launchcmbttn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles launchcmbttn.Click
         Try
 
-            Dim isExists() As Process
-            isExists = Process.GetProcessesByName("SydaVan Contacts")
+            Dim running() As Process
+            running = Process.GetProcessesByName("SydaVan Contacts")
 
-            If isExists.GetLength(0) = 0 Then
+            If running.GetLength(0) = 0 Then
 
                 Process.Start(PathGen.Generator.GetPath(PathGen.Generator.PathType.SysCmExe, False))
-            ElseIf isExists.GetLength(0) > 0 Then
+            ElseIf running.GetLength(0) > 0 Then
 
                 MessageBox.Show("SydaVan Contacts is already running.", "Application Running", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
