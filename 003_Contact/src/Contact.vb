@@ -3,8 +3,7 @@
 ''' earlier files may no longer load.
 ''' </summary>
 <Serializable()> Public Class Contact
-    ' Представляет сущность из однойименного класса.
-#Region "CommonClasses"
+#Region "Not Saved"
     ''' <summary>
     ''' Not saved, so after deserialization Path and Group are Nothing until the loader sets them
     ''' again.
