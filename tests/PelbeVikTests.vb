@@ -1,5 +1,5 @@
 ' PelbeVik's jobs through Form1's buttons and the dialogs that they open, on a database made from
-' 004_PelbeVik/Contacts.sql. The message boxes and dialogs are answered by Ui.Run.
+' PelbeVik/Contacts.sql. The message boxes and dialogs are answered by Ui.Run.
 Public Class PelbeVikTests
     Implements IDisposable
 
@@ -31,7 +31,7 @@ Public Class PelbeVikTests
     End Function
 
     Private Shared Sub MakeDatabase(ByVal path As String)
-        Sql(path, File.ReadAllText(RepoFile("004_PelbeVik/Contacts.sql")))
+        Sql(path, File.ReadAllText(RepoFile("PelbeVik/Contacts.sql")))
     End Sub
 
     ' Runs SQL on the database file, values as parameters @p0, @p1, ...; gives the first value it selects.
