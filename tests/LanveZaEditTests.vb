@@ -153,14 +153,22 @@ Partial Public Class LanveZaTests
         Dim f As LanveZa.Form1 = Written(String.Join(vbLf, Enumerable.Range(1, 120).Select(Function(i) "line " & i)))
         Dim pages As Integer = 0
         AddHandler f.PrintDocument1.PrintPage, Sub(s, e) pages += 1
+        ' Mono's preview draws its pages at its first paint, so the dialog is closed once they are there.
+        Dim closeWhenDrawn As Action(Of Form) = Sub(d)
+                                                    Dim until As Date = Now.AddSeconds(10)
+                                                    Do While pages = 0 AndAlso Now < until
+                                                        Pump(10)
+                                                    Loop
+                                                    d.Close()
+                                                End Sub
         Dim job As Integer = LastJob()
-        Run(Sub() f.btnPrintPreview.PerformClick(), Reply("PrintPreviewDialog", Sub(d) d.Close()))
+        Run(Sub() f.btnPrintPreview.PerformClick(), Reply("PrintPreviewDialog", closeWhenDrawn))
         Assert.Equal(Note(f).Text, f.richtextbox2.Text.TrimEnd())
         Assert.Equal(2, pages)
         Run(Sub() f.btnPrint.PerformClick(), Reply("Print", Click("OK")))
         Assert.Equal(job + 1, LastJob())
         pages = 0
-        Run(Sub() f.btnPrintPreview.PerformClick(), Reply("PrintPreviewDialog", Sub(d) d.Close()))
+        Run(Sub() f.btnPrintPreview.PerformClick(), Reply("PrintPreviewDialog", closeWhenDrawn))
         Assert.Equal(2, pages)
         Assert.Equal(job + 1, LastJob())
     End Sub
