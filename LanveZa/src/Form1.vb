@@ -205,6 +205,7 @@ Partial Public Class Form1
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.NotifyIcon1.Dispose() ' Mono leaves the tray icon to its finalizer, which fails once the X connection has closed
+        My.Forms.Dialog1 = Nothing : My.Forms.Dialog10 = Nothing : My.Forms.Dialog14 = Nothing ' disposes the dialogs: Mono makes each the owner of the message boxes over it, and that pair fails in the finalizers at exit
     End Sub
 
     Private Sub renametab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles renametab.Click

@@ -48,6 +48,10 @@ Public Class Form1
         End Try
     End Sub
 
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        My.Forms.Dialog1 = Nothing : My.Forms.Dialog2 = Nothing : My.Forms.Dialog3 = Nothing ' disposes the dialogs: Mono makes each the owner of the message boxes over it, and that pair fails in the finalizers at exit
+    End Sub
+
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             If (apperror = True) Then
